@@ -628,7 +628,7 @@ Public Class Comandos
             OpenFileDialog1.InitialDirectory = My.Settings.ComandosOpenPath
             ' If the saved folder lies outside the project folder, the dialog opens in the project
             ' folder instead.
-            If ProjetoCaminho <> "" AndAlso Not OpenFileDialog1.InitialDirectory.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+            If ProjetoCaminho <> "" AndAlso Not OpenFileDialog1.InitialDirectory.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                 OpenFileDialog1.InitialDirectory = ProjetoCaminho
             End If
         Catch ex As Exception
@@ -652,7 +652,7 @@ Public Class Comandos
         ' ProjetoCaminho "C:\site", "C:\site\img\a.png" becomes "/img/a.png". Outside the project,
         ' only the file name is kept.
         CType(Painel1.Controls(Atributos.Text & "-obj"), TextBox).Text = Path.GetFileName(OpenFileDialog1.FileName)
-        If ProjetoCaminho <> "" AndAlso OpenFileDialog1.FileName.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+        If ProjetoCaminho <> "" AndAlso OpenFileDialog1.FileName.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
             CType(Painel1.Controls(Atributos.Text & "-obj"), TextBox).Text = OpenFileDialog1.FileName.Replace(ProjetoCaminho, "").Replace("\", "/")
         End If
         If OpenFileDialog1.Title = "Selecionar arquivo" Then
@@ -747,7 +747,7 @@ Public Class Comandos
                 OpenFileDialog1.FilterIndex = 0
             End If
             OpenFileDialog1.InitialDirectory = My.Settings.ComandosOpenPathImg
-            If ProjetoCaminho <> "" AndAlso Not OpenFileDialog1.InitialDirectory.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+            If ProjetoCaminho <> "" AndAlso Not OpenFileDialog1.InitialDirectory.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                 OpenFileDialog1.InitialDirectory = ProjetoCaminho
             End If
         Catch ex As Exception

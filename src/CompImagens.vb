@@ -25,7 +25,7 @@ Public Class CompImagens
             If ProjetoCaminho <> "" Then
                 ' If the last folder is not inside the project path, start in the project folder
                 ' instead.
-                If Not OpenFileDialog1.InitialDirectory.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+                If Not OpenFileDialog1.InitialDirectory.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                     OpenFileDialog1.InitialDirectory = ProjetoCaminho
                 End If
             End If

@@ -9,7 +9,7 @@ Public Class ConvImagens
             OpenFileDialog1.InitialDirectory = My.Settings.ComandosOpenPathImg
             If ProjetoCaminho <> "" Then
                 ' The saved folder is kept only if it lies inside the project folder.
-                If Not OpenFileDialog1.InitialDirectory.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+                If Not OpenFileDialog1.InitialDirectory.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                     OpenFileDialog1.InitialDirectory = ProjetoCaminho
                 End If
             End If

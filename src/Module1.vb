@@ -4,7 +4,7 @@ Module Module1
     Public Versao As String = ""
     Public Revisao As String = "0"
 
-    Public CaminhoPrograma As String = Application.StartupPath
+    Public CaminhoPrograma As String = Application.StartupPath & "\"
     ''' <summary>
     ''' The trailing backslash lets folder names such as "Templates\" be appended directly.
     ''' </summary>
@@ -58,8 +58,7 @@ Module Module1
             TextoCorrente.Focus()
         End If
 
-        ' CaminhoPrograma has no trailing separator added here, so this path is built from it
-        ' exactly as written.
+        ' CaminhoPrograma ends in a separator, so the folder name is appended straight to it.
         Dim ArquivoExiste As Boolean = My.Computer.FileSystem.FileExists(CaminhoPrograma & "Comandos\" & Tag & ".fcm")
 
         If My.Computer.Keyboard.ShiftKeyDown Or My.Computer.Keyboard.CtrlKeyDown Or My.Computer.Keyboard.AltKeyDown Then
@@ -665,4 +664,40 @@ Module Module1
 
 
     Public TabCounter As Integer = 0
+
+    ''' <summary>
+    ''' Opens an empty document in a new tab. The page is named "Tab" plus the new id and its
+    ''' editor a three-character prefix plus the same id, so "Tab12" holds "Txt12".
+    ''' </summary>
+    Public Sub AddNovaTab()
+        TabCounter += 1
+        Dim id As Integer = TabCounter
+        DocCaminho(id) = ""
+
+        Dim Texto As New RichTextBox With {
+            .Name = "Txt" & id,
+            .Dock = DockStyle.Fill,
+            .AcceptsTab = True,
+            .HideSelection = False,
+            .WordWrap = My.Settings.BreakLine,
+            .Font = myFontesAtual,
+            .ForeColor = myFontesAtualColor,
+            .BackColor = IIf(Principal.UsarDarkModeToolStripMenuItem.Checked, Color.Black, Color.White),
+            .ContextMenuStrip = Principal.HTMLContext
+        }
+        If Texto.ForeColor = Texto.BackColor Then Texto.ForeColor = IIf(Principal.UsarDarkModeToolStripMenuItem.Checked, Color.White, Color.Black)
+        AddHandler Texto.KeyPress, AddressOf NovoTextoKey
+        AddHandler Texto.KeyUp, AddressOf NovoTextoKeyUp
+        AddHandler Texto.KeyDown, AddressOf NovoTextoKeyDown
+        AddHandler Texto.TextChanged, AddressOf NovoTextoChanged
+        AddHandler Texto.Click, AddressOf NovoTextoClick
+
+        Dim Pagina As New TabPage With {.Name = "Tab" & id, .Text = "Documento " & id}
+        Pagina.Controls.Add(Texto)
+        Principal.Tabs.TabPages.Add(Pagina)
+        Principal.Tabs.SelectedTab = Pagina
+        TextoCorrente = Texto
+        Texto.Modified = False
+        UpPosicao()
+    End Sub
 End Module

@@ -6,8 +6,14 @@ Partial Public Class Principal
   Inherits System.Windows.Forms.Form
 
   Private Sub Principal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ' Under Mono a change of ShowInTaskbar recreates the window and raises Load again; the
+    ' program loads once.
+    Static Carregado As Boolean
+    If Carregado Then Exit Sub
+    Carregado = True
     Try
-      Visible = False
+      ' The form is not hidden here: under Mono, hiding it inside Load stops its controls from
+      ' being created. It stays minimized, as the designer leaves it, while it loads.
       ' The named mutex is shared across processes, and the zero timeout makes the check return at
       ' once. A second copy shows the message and closes before anything is loaded or deleted.
       Dim Instancia As New Mutex(initiallyOwned:=True, name:="PrivoBex6")

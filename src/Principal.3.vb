@@ -199,7 +199,7 @@ Partial Public Class Principal
         UsarFonteCoderToolStripMenuItem.Checked = True
         AjustaFonteLoad(sender.ToString)
         ' The background is black in dark mode and white otherwise.
-        AjustaFonte(myFontesAtual, myFontesAtualColor, CType(IIf(UsarDarkModeToolStripMenuItem.Checked, Color.Black, Color.White), Color))
+        AjustaFonte(myFontesAtual, myFontesAtualColor, CType(IIf(UsarDarkModeToolStripMenuItem.Checked, Drawing.Color.Black, Drawing.Color.White), Drawing.Color))
     End Sub
 
 #End Region
@@ -244,7 +244,7 @@ Partial Public Class Principal
             isLatin1.Visible = IIf(TextoCorrente.Tag IsNot Nothing, True, False)
             UpPosicao()
             StatusNomeArquivo.Text = IIf(DocCaminho.Item(id) = "", "(ainda não gravado)", DocCaminho.Item(id))
-            StatusNomeArquivo.ForeColor = CType(IIf(TextoCorrente.Modified, Color.DarkRed, SystemColors.GrayText), Color)
+            StatusNomeArquivo.ForeColor = CType(IIf(TextoCorrente.Modified, Drawing.Color.DarkRed, SystemColors.GrayText), Drawing.Color)
             Text = $"{Versao}{IIf(DocCaminho.Item(id) = "", "", $" - [{DocCaminho.Item(id)}]")}"
             ' The manual undo and redo buffers hold whole texts of the previous tab's document.
             ' Clearing them here keeps an undo from pasting one file's text into another tab.

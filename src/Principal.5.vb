@@ -676,7 +676,7 @@ Partial Public Class Principal
                 ' This is a substring test with culture-sensitive, case-sensitive comparison, not
                 ' a prefix check. With ProjetoCaminho "C:\site", a saved "C:\site\css" is kept,
                 ' while a saved "D:\docs" is replaced by "C:\site".
-                If Not OpenFileDialog1.InitialDirectory.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+                If Not OpenFileDialog1.InitialDirectory.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                     OpenFileDialog1.InitialDirectory = ProjetoCaminho
                 End If
             End If

@@ -168,7 +168,7 @@ Partial Public Class Principal
                             If TextoCorrente.Tag Is Nothing Then
                                 My.Computer.FileSystem.WriteAllText(DocCaminho.Item(atual), TextoCorrente.Text, False, New System.Text.UTF8Encoding(False))
                             Else
-                                My.Computer.FileSystem.WriteAllText(DocCaminho.Item(atual), TextoCorrente.Text, False, System.Text.Encoding.Latin1)
+                                My.Computer.FileSystem.WriteAllText(DocCaminho.Item(atual), TextoCorrente.Text, False, System.Text.Encoding.GetEncoding("ISO-8859-1"))
                             End If
                             ' The time is read back after writing, so the next external-change
                             ' check compares against this save rather than the earlier load.
@@ -197,11 +197,11 @@ Partial Public Class Principal
             If Not TabWeb() Then
                 ' The default is the document's current encoding. The Shift prompts below only
                 ' offer the other one, with No as the default button.
-                Dim useEncoding As System.Text.Encoding = IIf(TextoCorrente.Tag Is Nothing, New System.Text.UTF8Encoding(False), System.Text.Encoding.Latin1)
+                Dim useEncoding As System.Text.Encoding = IIf(TextoCorrente.Tag Is Nothing, New System.Text.UTF8Encoding(False), System.Text.Encoding.GetEncoding("ISO-8859-1"))
                 If My.Computer.Keyboard.ShiftKeyDown Then
                     If TextoCorrente.Tag Is Nothing Then
                         If MsgBox("Você selecionou Salvar Como com a tecla Shift pressionada. Isso permite optar em salvar o arquivo com o formato ANSI ao invés do padrão UTF-8." & vbNewLine & vbNewLine & "Deseja salvar em ANSI?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Salvar em ANSI") = MsgBoxResult.Yes Then
-                            useEncoding = System.Text.Encoding.Latin1
+                            useEncoding = System.Text.Encoding.GetEncoding("ISO-8859-1")
                         End If
                     Else
                         If MsgBox("Você selecionou Salvar Como com a tecla Shift pressionada. Isso permite optar em salvar o arquivo com o formato UTF-8 ao invés do padrão ANSI." & vbNewLine & vbNewLine & "Deseja salvar em UTF-8?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Salvar em UTF-8") = MsgBoxResult.Yes Then
@@ -240,7 +240,7 @@ Partial Public Class Principal
                     End If
                     ' The project folder wins unless the last save folder lies inside it. For
                     ' example, project "C:\site" with SavePath "C:\site\css" keeps "C:\site\css".
-                    If (ProjetoCaminho <> "" And Not My.Settings.SavePath.Contains(ProjetoCaminho, StringComparison.CurrentCulture)) Then
+                    If (ProjetoCaminho <> "" And Not My.Settings.SavePath.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0) Then
                         dlgSave.InitialDirectory = ProjetoCaminho
                     End If
                 Catch ex As Exception
@@ -256,7 +256,7 @@ Partial Public Class Principal
                         My.Computer.FileSystem.WriteAllText(savepath, TextoCorrente.Text, False, useEncoding)
                         ' Tag is set to match the encoding actually written, so later plain saves
                         ' keep using it.
-                        If useEncoding Is System.Text.Encoding.Latin1 Then
+                        If useEncoding Is System.Text.Encoding.GetEncoding("ISO-8859-1") Then
                             TextoCorrente.Tag = {"latin1"}
                             isLatin1.Visible = True
                         Else
@@ -392,9 +392,9 @@ Partial Public Class Principal
             End Try
             Try
                 For Each proc As Process In Process.GetProcessesByName("PrivoBex6-php")
-                    ' Kill(True) also ends child processes of each matching process. Errors are
-                    ' ignored so the exit still completes.
-                    proc.Kill(True)
+                    ' Each matching server process is ended. Errors are ignored so the exit still
+                    ' completes.
+                    proc.Kill()
                 Next
             Catch ex As Exception
             End Try

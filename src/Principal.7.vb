@@ -233,7 +233,7 @@ Partial Public Class Principal
                 ' around the full replacement.
                 ManualUndo = TextoCorrente.Text
                 ManualUndoPos = TextoCorrente.SelectionStart
-                TextoCorrente.Text = TextoCorrente.Text.Replace(ComboProcurar.Text, ComboSubstituir.Text, myComparer)
+                TextoCorrente.Text = Replace(TextoCorrente.Text, ComboProcurar.Text, ComboSubstituir.Text, 1, -1, IIf(myComparer = StringComparison.Ordinal, CompareMethod.Binary, CompareMethod.Text))
                 ManualRedo = TextoCorrente.Text
                 ManualRedoPos = TextoCorrente.SelectionStart
 
@@ -432,7 +432,7 @@ Partial Public Class Principal
         If (MyTextoSalvo = "windows-1252" Or MyTextoSalvo = "ISO-8859-7") Then
             ' Both detected ANSI charsets are read as Latin-1, and the tab tag and status label
             ' mark the document as Latin-1.
-            MyTextoCarregado = IO.File.ReadAllText(Arquivo, System.Text.Encoding.Latin1)
+            MyTextoCarregado = IO.File.ReadAllText(Arquivo, System.Text.Encoding.GetEncoding("ISO-8859-1"))
             TextoCorrente.Tag = {"latin1"}
             ' The function is Shared, so it reaches the label through the form's default instance.
             Principal.isLatin1.Visible = True

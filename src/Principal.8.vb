@@ -133,7 +133,7 @@ Partial Public Class Principal
             If Tabs.TabPages("TabWeb" & meuDoc) IsNot Nothing Then Tabs.TabPages("TabWeb" & meuDoc).Text = "👁 " & Path.GetFileName(urlUsar)
         End If
         If ProjetoURL <> "" Then
-            If urlUsar.Contains(ProjetoCaminho, StringComparison.CurrentCulture) Then
+            If urlUsar.IndexOf(ProjetoCaminho, StringComparison.CurrentCulture) >= 0 Then
                 urlUsar = ProjetoURL & urlUsar.Replace(ProjetoCaminho, "").Replace("\", "/")
                 custom = True
             End If
@@ -168,7 +168,7 @@ Partial Public Class Principal
                         ' and its folder must change to this document's folder.
                         Dim killNode = Process.GetProcessesByName("PrivoBex6-php")
                         For node = 0 To killNode.Length - 1
-                            killNode(node).Kill(True)
+                            killNode(node).Kill()
                         Next
                         Dim php As New Process()
                         php.StartInfo.FileName = CaminhoPrograma & "PHP\PrivoBex6-php.exe"

@@ -2361,7 +2361,6 @@ Partial Class Principal
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.StatusStrip1)
         Me.DoubleBuffered = True
-        Me.Enabled = False
         Me.Icon = CType(resources.GetObject("$this.Icon"), Icon)
         Me.KeyPreview = True
         Me.Location = New Point(50, 60)

@@ -19,7 +19,7 @@ Partial Public Class Principal
     Friend WithEvents AdobeColorWheelToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AmpWhatToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GoogleMobileTestToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents InWebInternetToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RenteNexInternetToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AutoCompletarToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents FastKeysToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents FastKeysPHP As ToolStripMenuItem

@@ -101,7 +101,6 @@ Partial Class Projetos
         ' 
         txtURLPrev.Location = New Point(10, 140)
         txtURLPrev.Name = "txtURLPrev"
-        txtURLPrev.PlaceholderText = "http://"
         txtURLPrev.Size = New Size(495, 23)
         txtURLPrev.TabIndex = 5
         ' 

@@ -25,10 +25,10 @@ Public Class Projetos
     Private Sub BtnSelPasta_Click(sender As Object, e As EventArgs) Handles btnSelPasta.Click
         Dim objDialog As New FolderBrowserDialog
 
-        objDialog.InitialDirectory = My.Settings.SavePath
+        objDialog.SelectedPath = My.Settings.SavePath
         objDialog.Description = "Selecionar pasta"
         If Me.txtPathPrinc.Text <> "" Then
-            objDialog.InitialDirectory = Me.txtPathPrinc.Text
+            objDialog.SelectedPath = Me.txtPathPrinc.Text
         End If
 
         If objDialog.ShowDialog = DialogResult.OK Then
@@ -79,12 +79,12 @@ Public Class Projetos
             ' This is an ordinal, case-sensitive check, so a URL starting with "HTTP" is rejected.
             ' An empty URL skips both checks and is saved empty.
             If Not Me.txtURLPrev.Text.Trim.StartsWith("http", StringComparison.Ordinal) Then
-                MsgBox("O endereço de preview deve iniciar com http:// ou https://.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Protocolo")
+                MsgBox("O endereço de preview deve iniciar com http:// ou https://.", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Protocolo")
                 Exit Sub
             End If
 
             If Not Uri.IsWellFormedUriString(Me.txtURLPrev.Text.Trim, UriKind.Absolute) Then
-                MsgBox("O endereço de preview informado é inválido.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "URL")
+                MsgBox("O endereço de preview informado é inválido.", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "URL")
                 Exit Sub
             End If
 
@@ -93,8 +93,8 @@ Public Class Projetos
 
         ' The combo text is the file name. The same path is built on save, remove and load, so
         ' changing it means changing all of them.
-        If Path.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
-            If MsgBox("O projeto especificado já existe, deseja atualizá-lo com as novas informações?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Projeto existente") = MsgBoxResult.No Then
+        If File.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
+            If MsgBox("O projeto especificado já existe, deseja atualizá-lo com as novas informações?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "Projeto existente") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
@@ -107,9 +107,9 @@ Public Class Projetos
 
         Try
             File.WriteAllText(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj", sNewProj)
-            MsgBox("O projeto foi gravado com sucesso.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Projeto gravado")
+            MsgBox("O projeto foi gravado com sucesso.", MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "Projeto gravado")
         Catch ex As Exception
-            MsgBox("Erro ao gravar o arquivo de projeto, verifique se você tem permissão de gravação na pasta.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro")
+            MsgBox("Erro ao gravar o arquivo de projeto, verifique se você tem permissão de gravação na pasta.", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "Erro")
             Exit Sub
         End Try
 
@@ -133,11 +133,11 @@ Public Class Projetos
 
     Private Sub BtnRemover_Click(sender As Object, e As EventArgs) Handles btnRemover.Click
 
-        If Not Path.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
+        If Not File.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
             Exit Sub
         Else
 
-            If MsgBox("Confirma excluir as informações deste projeto?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Remover projeto") = MsgBoxResult.No Then
+            If MsgBox("Confirma excluir as informações deste projeto?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "Remover projeto") = MsgBoxResult.No Then
                 Exit Sub
             End If
 
@@ -146,7 +146,7 @@ Public Class Projetos
         Try
             File.Delete(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj")
         Catch ex As Exception
-            MsgBox("Erro ao excluir o arquivo de projeto, verifique se você tem permissão de gravação na pasta.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro")
+            MsgBox("Erro ao excluir o arquivo de projeto, verifique se você tem permissão de gravação na pasta.", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "Erro")
             Exit Sub
         End Try
 
@@ -161,18 +161,18 @@ Public Class Projetos
 
     Private Sub CmbProjeto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbProjeto.SelectedIndexChanged
 
-        If Path.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
+        If File.Exists(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj") Then
             Try
                 ' The file holds three lines in the order written on save (folder, preview URL,
                 ' stylesheet), each ended by vbNewLine. A file with fewer lines throws here and
                 ' ends in the error message below.
-                Dim arrLinhas() As String = File.ReadAllText(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj").Split(vbNewLine)
+                Dim arrLinhas() As String = File.ReadAllText(CaminhoDados & "Projetos\" & Me.cmbProjeto.Text & ".fpj").Split({vbNewLine}, StringSplitOptions.None)
                 Me.txtPathPrinc.Text = arrLinhas(0)
                 Me.txtURLPrev.Text = arrLinhas(1)
                 Me.txtArqEstilos.Text = arrLinhas(2)
 
             Catch ex As Exception
-                MsgBox("Erro ao ler o arquivo de projeto", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Erro")
+                MsgBox("Erro ao ler o arquivo de projeto", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "Erro")
 
             End Try
 

@@ -30,7 +30,7 @@ Public Class Templates
         If txtTexto.Text = "" Or cmbTemplate.Text = "" Then Exit Sub
 
         ' OrElse asks only when the file already exists; any answer other than No overwrites it.
-        If Not Path.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") OrElse MsgBox("O template especificado já existe, deseja atualizá-lo com as novas informações?", vbQuestion + vbYesNo + vbDefaultButton2, "Template existente") <> vbNo Then
+        If Not File.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") OrElse MsgBox("O template especificado já existe, deseja atualizá-lo com as novas informações?", vbQuestion + vbYesNo + vbDefaultButton2, "Template existente") <> vbNo Then
             Try
                 File.WriteAllText(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm", txtTexto.Text)
             Catch ex As Exception
@@ -52,7 +52,7 @@ Public Class Templates
 
     Private Sub BtnRemover_Click(sender As Object, e As EventArgs) Handles btnRemover.Click
         ' Nothing happens unless the typed name matches an existing template file.
-        If Not Path.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") Then Exit Sub
+        If Not File.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") Then Exit Sub
         If MsgBox("Confirma excluir este template?", vbQuestion + vbYesNo + vbDefaultButton2, "Remover template") <> vbNo Then
             Try
                 File.Delete(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm")
@@ -67,7 +67,7 @@ Public Class Templates
     End Sub
 
     Private Sub CmbTemplate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTemplate.SelectedIndexChanged
-        If Not Path.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") Then Exit Sub
+        If Not File.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") Then Exit Sub
         Try
             Dim TextoTemplate As String = File.ReadAllText(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm")
             txtTexto.Text = TextoTemplate
