@@ -122,37 +122,37 @@ Partial Public Class Principal
     Private Sub GoogleFontesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleFontesToolStripMenuItem.Click
         URLOpen("https://fonts.google.com/")
     End Sub
-    Private Sub FotorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FotorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FotorToolStripMenuItem.Click
         URLOpen("https://www.fotor.com/")
     End Sub
-    Private Sub QRCodeMonkeyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QRCodeMonkeyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QRCodeMonkeyToolStripMenuItem.Click
         URLOpen("https://www.qrcode-monkey.com/")
     End Sub
-    Private Sub ScreenflyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ScreenflyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScreenflyToolStripMenuItem.Click
         URLOpen("https://bluetree.ai/screenfly/")
     End Sub
-    Private Sub UnicodeTableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnicodeTableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnicodeTableToolStripMenuItem.Click
         URLOpen("https://unicode-table.com/pt/")
     End Sub
-    Private Sub WhatFontIsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WhatFontIsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WhatFontIsToolStripMenuItem.Click
         URLOpen("https://www.whatfontis.com/")
     End Sub
-    Private Sub FaviconGeneratorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FaviconGeneratorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaviconGeneratorToolStripMenuItem.Click
         URLOpen("https://realfavicongenerator.net/")
     End Sub
-    Private Sub BoxShadowGeneratorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BoxShadowGeneratorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoxShadowGeneratorToolStripMenuItem.Click
         URLOpen("https://box-shadow.dev/")
     End Sub
-    Private Sub AdobeColorWheelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AdobeColorWheelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdobeColorWheelToolStripMenuItem.Click
         URLOpen("https://color.adobe.com/pt/create/color-wheel/")
     End Sub
-    Private Sub AmpWhatToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AmpWhatToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmpWhatToolStripMenuItem.Click
         URLOpen("https://www.amp-what.com/")
     End Sub
-    Private Sub GoogleMobileTestToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GoogleMobileTestToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoogleMobileTestToolStripMenuItem.Click
         URLOpen("https://www.thinkwithgoogle.com/feature/testmysite/")
     End Sub
-    Private Sub RenteNexInternetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RenteNexInternetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenteNexInternetToolStripMenuItem.Click
         URLOpen("https://www.webcompany.example/")
     End Sub
 #End Region
@@ -241,51 +241,51 @@ Partial Public Class Principal
         ImagemToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
     End Sub
     ' FAST PHP KEY
-    Private Sub FastKeysPHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FastKeysPHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FastKeysPHP.Click
         NovoTextoKeyIns("<?", "?>", Nothing, 0)
     End Sub
     ' FAST ASP KEY
-    Private Sub FastKeysASP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FastKeysASP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FastKeysASP.Click
         NovoTextoKeyIns("<%", "%>", Nothing, 0)
     End Sub
     ' NBSP
-    Private Sub NbspToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NbspToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NbspToolStripMenuItem.Click
         InsereTextoSimples("&nbsp;")
     End Sub
     ' LT
-    Private Sub LtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LtToolStripMenuItem.Click
         InsereTextoSimples("&lt;")
     End Sub
     ' GT
-    Private Sub GtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GtToolStripMenuItem.Click
         InsereTextoSimples("&gt;")
     End Sub
     ' FAST KEYS COMMENT
-    Private Sub FastKeysComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FastKeysComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FastKeysComment.Click
         NovoTextoKeyIns("<!-- ", " -->", Nothing, 0)
     End Sub
     ' AMP
-    Private Sub AmpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AmpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmpToolStripMenuItem.Click
         InsereTextoSimples("&amp;")
     End Sub
     ' QUOT
-    Private Sub QuotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuotToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuotToolStripMenuItem.Click
         InsereTextoSimples("&quot;")
     End Sub
     ' EURO
-    Private Sub EuroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EuroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EuroToolStripMenuItem.Click
         InsereTextoSimples("&euro;")
     End Sub
     ' copy
-    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         InsereTextoSimples("&copy;")
     End Sub
     ' reg
-    Private Sub RegToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegToolStripMenuItem.Click
         InsereTextoSimples("&reg;")
     End Sub
     ' FAST KEYS COMMENT JS
-    Private Sub FastKeysCommentJS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FastKeysCommentJS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FastKeysCommentJS.Click
         NovoTextoKeyIns("/* ", " */", Nothing, 0)
     End Sub
     ' hipertexto
@@ -297,7 +297,7 @@ Partial Public Class Principal
         HipertextoToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
     End Sub
     ' cabeçalho
-    Private Sub CabeçalhoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CabeçalhoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CabeçalhoToolStripMenuItem.Click
         ProcessaComando("head", True, True, True)
         ' Holding Ctrl inserts only the head tag, without the generator meta line.
         If My.Computer.Keyboard.CtrlKeyDown = True Then Exit Sub
@@ -322,7 +322,7 @@ Partial Public Class Principal
         CorpoToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
     End Sub
     ' TÍTULO
-    Private Sub TítuloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TítuloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TítuloToolStripMenuItem.Click
         ProcessaComando("title", True, False, True)
         SetStatus("Título", False)
     End Sub
@@ -335,7 +335,7 @@ Partial Public Class Principal
         SetStatus("Metadados", False)
     End Sub
     ' auto completar
-    Private Sub AutoCompletarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoCompletarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoCompletarToolStripMenuItem.Click
         ' This moves the focus to the command combo, where typing and pressing Enter inserts the
         ' chosen command.
         Comandos.Focus()
@@ -419,7 +419,7 @@ Partial Public Class Principal
 
 #Region "Tag's de html"
     ' TH
-    Private Sub TableHeaderToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TableHeaderToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableHeaderToolStripMenuItem1.Click
         ProcessaComando("th", True, False, True)
         SetStatus("Header de tabela", False)
     End Sub
@@ -434,32 +434,32 @@ Partial Public Class Principal
         SetStatus("Campo de formulário", False)
     End Sub
     ' button
-    Private Sub BotãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BotãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotãoToolStripMenuItem.Click
         ProcessaComando("button", True, False, True)
         SetStatus("Botão de formulário", False)
     End Sub
     ' grupo de seleção
-    Private Sub GrupoDeSeleçãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GrupoDeSeleçãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrupoDeSeleçãoToolStripMenuItem.Click
         ProcessaComando("optgroup", True, False, True)
         SetStatus("Grupo de seleção", False)
     End Sub
     ' label
-    Private Sub LabelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelToolStripMenuItem.Click
         ProcessaComando("label", True, False, True)
         SetStatus("Label de campo", False)
     End Sub
     ' style
-    Private Sub EstilosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EstilosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EstilosToolStripMenuItem.Click
         ProcessaComando("style", True, True, True)
         SetStatus("Estilos", False)
     End Sub
     ' AUDIO
-    Private Sub AudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AudioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioToolStripMenuItem.Click
         ProcessaComando("audio", True, False, True)
         SetStatus("Audio", False)
     End Sub
     ' DATA LIST
-    Private Sub ListaDeSeleçãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListaDeSeleçãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListaDeSeleçãoToolStripMenuItem.Click
         ProcessaComando("datalist", True, True, True)
         SetStatus("Lista de seleção", False)
     End Sub

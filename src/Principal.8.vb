@@ -373,7 +373,7 @@ Partial Public Class Principal
         URLOpen("https://www.lipsum.com/")
     End Sub
 
-    Private Sub ComboProcurar_TextChanged(sender As Object, e As EventArgs)
+    Private Sub ComboProcurar_TextChanged(sender As Object, e As EventArgs) Handles ComboProcurar.TextChanged
         ' A replacement typed for an earlier search term is cleared when the term changes.
         ComboSubstituir.Text = ""
     End Sub
