@@ -22,7 +22,7 @@ Public Class ConvImagens
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.Title = "Selecionar imagens"
-        OpenFileDialog1.Filter = "Arquivos PNG (*.png)|*.png|Arquivos JPG (*.jpg,*.jpeg)|*.jpg;*.jpg|Arquivos WEBP (*.webp)|*.webp|Arquivos GIF (*.gif)|*.gif|Todos os Arquivos|*.*"
+        OpenFileDialog1.Filter = "Arquivos PNG (*.png)|*.png|Arquivos JPG (*.jpg,*.jpeg)|*.jpg;*.jpeg|Arquivos WEBP (*.webp)|*.webp|Arquivos GIF (*.gif)|*.gif|Todos os Arquivos|*.*"
         OpenFileDialog1.ShowDialog()
 
     End Sub

@@ -5,6 +5,7 @@ Namespace WinForms
 
     Public Class WebView2
         Inherits Control
+        Implements ComponentModel.ISupportInitialize
 
         Private ReadOnly Tela As New TextBox With {.Multiline = True, .ReadOnly = True, .Dock = DockStyle.Fill, .ScrollBars = ScrollBars.Both, .WordWrap = False}
         Private vSource As Uri
@@ -38,6 +39,12 @@ Namespace WinForms
                 Mostra(value, value.ToString & vbCrLf & vbCrLf & Conteudo)
             End Set
         End Property
+
+        Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Public Function EnsureCoreWebView2Async(Optional environment As Core.CoreWebView2Environment = Nothing) As Task
             Return Task.FromResult(True)
