@@ -96,10 +96,12 @@ Public Class Comandos
                 .DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
             End With
             vColEvento = vColEvento_Ent
-            gEventos.Columns.Add(vColEvento)
+            ' The items go in before the column joins its grid: under Mono, adding items to a
+            ' column already in a grid throws.
             For Each vEvento In Eventos
                 vColEvento.Items.Add(vEvento)
             Next
+            gEventos.Columns.Add(vColEvento)
             vColEvAcao_Ent = New DataGridViewTextBoxColumn
             With vColEvAcao_Ent
                 .HeaderText = "Ação"
@@ -119,10 +121,10 @@ Public Class Comandos
                 .DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
             End With
             vColEstilo = vColEstilo_Ent
-            gEstilos.Columns.Add(vColEstilo)
             For Each vEstilo In Estilos
                 vColEstilo.Items.Add(vEstilo)
             Next
+            gEstilos.Columns.Add(vColEstilo)
             vColEstAcao_Ent = New DataGridViewTextBoxColumn
             With vColEstAcao_Ent
                 .HeaderText = "Ação"
@@ -868,6 +870,9 @@ Public Class Comandos
     End Sub
 
     Private Sub MontaSaida()
+        ' Under Mono the port's Mask, set in InitializeComponent, raises TextChanged before any
+        ' attribute is selected.
+        If Atributos.SelectedItem Is Nothing Then Exit Sub
         Dim vEnc() As Control = Controls.Find(Atributos.SelectedItem.ToString.ToLower & "-obj", True),
             vTxt As String = ""
         Select Case Abas.SelectedTab.Text

@@ -297,7 +297,7 @@ Module Module1
 
         For Each Guia As Control In Principal.Tabs.Controls
 
-            For Each RTB As RichTextBox In Guia.Controls
+            For Each RTB As RichTextBox In Guia.Controls.OfType(Of RichTextBox)
                 Dim ModifyAtual As Boolean
                 Try
                     ' The modified flag is saved and put back, so restyling does not mark

@@ -352,7 +352,9 @@ Partial Public Class Principal
         ' Redrawing stops while the undo runs and starts again at the end of this method. The lock
         ' takes the window handle, and 0 releases it.
         LockWindowUpdate(Handle)
-        If TextoCorrente.CanUndo Then
+        ' A text tool's own undo comes first: under Mono the RichTextBox undoes only part of a
+        ' replaced selection.
+        If TextoCorrente.CanUndo And ManualUndo = "" Then
             TextoCorrente.Undo()
             ' The view only scrolls when the restored caret is off screen, so an undo in view does
             ' not move the page.

@@ -453,7 +453,7 @@ Partial Public Class Principal
             If Module1.TabWeb = False Then
                 ' When a combo box has focus, the command does nothing to the document.
                 If TypeOf Me.ActiveControl Is ComboBox Then
-                ElseIf TextoCorrente.CanRedo Then
+                ElseIf TextoCorrente.CanRedo And ManualRedo = "" Then
                     ' Window updates stay locked until LockWindowUpdate(0), so every path through
                     ' this branch must reach that call.
                     LockWindowUpdate(Me.Handle)

@@ -97,8 +97,8 @@ Public Class Sobre
 
         If e.KeyChar = Chr(27) Then Me.Close()
 
-        ' Keys are ignored until an "f" starts the sequence.
-        If Pressado = "" And e.KeyChar.ToString.Equals("f", StringComparison.CurrentCultureIgnoreCase) = False Then Exit Sub
+        ' Keys are ignored until a "p" starts the sequence.
+        If Pressado = "" And e.KeyChar.ToString.Equals("p", StringComparison.CurrentCultureIgnoreCase) = False Then Exit Sub
 
         Pressado &= e.KeyChar.ToString.ToLower
 

@@ -1,0 +1,25 @@
+<Collection("Programa")>
+Public Class ProcurarTeste
+
+    <Fact>
+    Public Sub ProcuraVoltaAoInicioRespeitaOCasoESubstitui()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       AddNovaTab()
+                       TextoCorrente.Text = "Casa casa CASA"
+                       TextoCorrente.SelectionStart = 12
+                       p.ComboProcurar.Text = "casa"
+                       p.ButProcurar.PerformClick()
+                       Assert.Equal(0, TextoCorrente.SelectionStart)
+                       p.ProcurarCaso.PerformClick()
+                       Assert.Equal("Caso sensitivo", p.ProcurarCaso.Text)
+                       p.ButProcurar.PerformClick()
+                       Assert.Equal(5, TextoCorrente.SelectionStart)
+                       p.ComboSubstituir.Text = "lar"
+                       p.ButSubstituir.PerformClick()
+                       Assert.Equal("Casa lar CASA", TextoCorrente.Text)
+                       Assert.Equal("casa" & vbTab & "lar", Global.PrivoBex.My.Settings.Procurar(0))
+                       p.ProcurarCaso.PerformClick()
+                   End Sub)
+    End Sub
+End Class
