@@ -34,7 +34,7 @@ Partial Public Class Principal
                 End If
             Next
             CType(sender, ToolStripMenuItem).Checked = True
-            Dim projeto() As String = File.ReadAllText($"{CaminhoDados}Projetos\{sender}.fpj").Split(vbCrLf)
+            Dim projeto() As String = File.ReadAllText($"{CaminhoDados}Projetos\{sender}.fpj").Split({vbCrLf}, StringSplitOptions.None)
             ProjetoCaminho = projeto(0)
             ProjetoURL = projeto(1)
             If ProjetoURL <> "" AndAlso ProjetoURL.Substring(ProjetoURL.Length - 1) <> "/" Then
