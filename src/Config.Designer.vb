@@ -371,6 +371,7 @@ Partial Class Config
         ' 
         AutoScaleDimensions = New SizeF(7F, 15F)
         AutoScaleMode = AutoScaleMode.Font
+        Font = New Font("Segoe UI", 9.0F)
         ClientSize = New Size(562, 247)
         Controls.Add(ConfigTab)
         FormBorderStyle = FormBorderStyle.FixedSingle

@@ -120,6 +120,7 @@ Partial Class Templates
         ' 
         AutoScaleDimensions = New SizeF(7F, 15F)
         AutoScaleMode = AutoScaleMode.Font
+        Font = New Font("Segoe UI", 9.0F)
         ClientSize = New Size(617, 237)
         Controls.Add(GroupBox1)
         FormBorderStyle = FormBorderStyle.FixedSingle

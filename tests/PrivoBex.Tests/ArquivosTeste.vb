@@ -39,4 +39,20 @@ Public Class ArquivosTeste
                        Assert.Equal(arquivo, DocCaminho(IDTabAtual()))
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub HistoricoPerdeOsArquivosQueNaoExistemMais()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       Dim existe = IO.Path.Combine(IO.Path.GetTempPath(), "existe.html")
+                       IO.File.WriteAllText(existe, "<p>sim</p>")
+                       HistoricoAdd(IO.Path.Combine(IO.Path.GetTempPath(), "sumiu.html"))
+                       HistoricoAdd(existe)
+                       HistoricoLimparBusca(Nothing, EventArgs.Empty)
+                       Dim historico = Global.PrivoBex.My.Settings.Historico.Cast(Of String).ToList
+                       Assert.Equal(existe, historico(0))
+                       Assert.DoesNotContain(IO.Path.Combine(IO.Path.GetTempPath(), "sumiu.html"), historico)
+                       Assert.Contains(p.HistóricoToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = existe)
+                   End Sub)
+    End Sub
 End Class
