@@ -30,4 +30,24 @@ Public Class PreferenciasTeste
                        End Try
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DarkModeMudaOsEditoresMesmoComPreviewAberto()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       AddNovaTab()
+                       TextoCorrente.Modified = False
+                       Dim editor = TextoCorrente
+                       p.PreviewToolStripMenuItem.PerformClick()
+                       p.UsarDarkModeToolStripMenuItem.PerformClick()
+                       Try
+                           Assert.True(Global.PrivoBex.My.Settings.DarkMode)
+                           Assert.Equal(Color.Black, editor.BackColor)
+                           Assert.NotEqual(editor.BackColor, editor.ForeColor)
+                       Finally
+                           p.UsarDarkModeToolStripMenuItem.PerformClick()
+                       End Try
+                       Assert.Equal(Color.White, editor.BackColor)
+                   End Sub)
+    End Sub
 End Class
