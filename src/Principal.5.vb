@@ -508,7 +508,8 @@ Partial Public Class Principal
             OText = TextoCorrente.SelectedText
         End If
 
-        texto = OText
+        texto = TextoCorrente.Text
+        Dim pos As Integer = TextoCorrente.SelectionStart
         OText = UCase(OText)
 
         If Not OText = texto Then
@@ -519,6 +520,8 @@ Partial Public Class Principal
             End If
             ManualUndo = texto
             ManualRedo = TextoCorrente.Text
+            ManualUndoPos = pos
+            ManualRedoPos = TextoCorrente.SelectionStart
             TextoCorrente.Modified = True
         End If
 

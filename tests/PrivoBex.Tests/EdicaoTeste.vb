@@ -31,6 +31,11 @@ Public Class EdicaoTeste
                        Assert.Equal("a" & vbLf & "b", TextoCorrente.Text)
                        p.RefazerToolStripMenuItem.PerformClick()
                        Assert.Equal("a b", TextoCorrente.Text)
+                       TextoCorrente.Select(2, 1)
+                       p.TodosEmMaiúsculoToolStripMenuItem.PerformClick()
+                       Assert.Equal("a B", TextoCorrente.Text)
+                       p.DesfazerToolStripMenuItem.PerformClick()
+                       Assert.Equal("a b", TextoCorrente.Text)
                    End Sub)
     End Sub
 End Class
