@@ -110,6 +110,8 @@ Partial Public Class Principal
     Private Sub Principal_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         ' Settings are saved on close unless iniClose was set.
         If iniClose = False Then My.Settings.Save()
+        ' A tray icon left to the finalizer keeps the process alive under Mono.
+        NotifyIcon1.Dispose()
     End Sub
 
 #Region "Documentação"

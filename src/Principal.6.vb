@@ -101,7 +101,7 @@ Partial Public Class Principal
     Private Sub FecharToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FecharToolStripMenuItem.Click
         If Not Tabs.SelectedTab Is Nothing Then
             If TabWeb() Then
-                Tabs.TabPages.RemoveAt(Tabs.SelectedIndex)
+                RemoveAba(Tabs.SelectedTab)
             Else
                 ' A modified document that is now empty is closed without a prompt.
                 If TextoCorrente.Modified And TextoCorrente.TextLength > 0 Then
@@ -115,10 +115,10 @@ Partial Public Class Principal
                 Dim atual As Integer = IDTabAtual()
                 DocCaminho.Remove(atual)
                 DocGravadoEm.Remove(atual)
-                Tabs.TabPages.RemoveAt(Tabs.SelectedIndex)
+                RemoveAba(Tabs.SelectedTab)
                 Try 'se tem um result tab aberto pro doc, fecha
                     Dim webtemp As TabPage = Tabs.TabPages("TabWeb" & atual)
-                    Tabs.TabPages.Remove(webtemp)
+                    RemoveAba(webtemp)
                 Catch ex As Exception
                 End Try
                 ' With no tabs left, the status bar is reset to its idle state.
@@ -140,6 +140,14 @@ Partial Public Class Principal
                 SetStatus("Documento fechado (" & atual & ")")
             End If
         End If
+    End Sub
+
+    ' Windows selects the first tab when the selected one is removed. Mono raises no
+    ' SelectedIndexChanged then, and fails when the removed page holds the focus, so the tab to
+    ' show (or none) is selected before the removal.
+    Private Sub RemoveAba(Pagina As TabPage)
+        If Pagina Is Tabs.SelectedTab Then Tabs.SelectedIndex = IIf(Tabs.TabCount = 1, -1, IIf(Tabs.SelectedIndex = 0, 1, 0))
+        Tabs.TabPages.Remove(Pagina)
     End Sub
 
     Private Sub SalvarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalvarToolStripMenuItem.Click
@@ -272,6 +280,7 @@ Partial Public Class Principal
                         StatusNomeArquivo.Text = savepath
                         Tabs.SelectedTab.ToolTipText = savepath
                         Tabs.SelectedTab.Text = IO.Path.GetFileName(savepath)
+                        Me.Text = Versao & " - [" & savepath & "]"
                         TextoCorrente.Modified = False
                         HistoricoAdd(savepath)
                         SetStatus("Documento gravado")
@@ -379,7 +388,7 @@ Partial Public Class Principal
                     DocCaminho.Remove(t.Name.Substring(3))
                     DocGravadoEm.Remove(t.Name.Substring(3))
                 End If
-                Tabs.TabPages.Remove(t)
+                RemoveAba(t)
             Loop
             Try
                 ' Everything in the Temp folder under CaminhoDados is deleted. The loop sits

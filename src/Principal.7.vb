@@ -184,7 +184,7 @@ Partial Public Class Principal
                     TextoCorrente.Focus()
                 End If
 
-                If e.KeyValue = Keys.Tab And e.Control Then
+                If e.KeyCode = Keys.Tab And e.Control Then
                     ' Ctrl+Tab on the last tab wraps to the first.
                     If Tabs.SelectedIndex = Tabs.TabCount - 1 Then
                         Tabs.SelectedIndex = 0

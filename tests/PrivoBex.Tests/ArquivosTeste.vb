@@ -55,4 +55,56 @@ Public Class ArquivosTeste
                        Assert.Contains(p.HistóricoToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = existe)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub FecharMostraOutroDocumentoEFecharOUltimoNaoEncerra()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       For Each aba As TabPage In p.Tabs.TabPages
+                           If TypeOf aba.Controls(0) Is RichTextBox Then CType(aba.Controls(0), RichTextBox).Modified = False
+                       Next
+                       While p.Tabs.TabCount > 0
+                           p.FecharToolStripMenuItem.PerformClick()
+                       End While
+                       Dim arquivos = {"um", "dois", "tres"}.Select(Function(n) IO.Path.Combine(IO.Path.GetTempPath(), n & ".html")).ToArray
+                       For Each arquivo In arquivos
+                           IO.File.WriteAllText(arquivo, IO.Path.GetFileNameWithoutExtension(arquivo))
+                           p.OpenHistorico(arquivo, EventArgs.Empty)
+                       Next
+                       p.Tabs.SelectedIndex = 1
+                       For vez = 1 To 2
+                           TextoCorrente.Focus()
+                           p.FecharToolStripMenuItem.PerformClick()
+                           Assert.Same(p.Tabs.SelectedTab.Controls(0), TextoCorrente)
+                           Assert.True(p.Tabs.SelectedTab.Visible)
+                           Assert.Equal("um", TextoCorrente.Text)
+                           Assert.Contains("um.html", p.Text)
+                           p.Tabs.SelectedIndex = p.Tabs.TabCount - 1
+                       Next
+                       TextoCorrente.Text = "um mudado"
+                       TextoCorrente.Modified = True
+                       p.SalvarToolStripMenuItem.PerformClick()
+                       Assert.Equal("um mudado", IO.File.ReadAllText(arquivos(0)))
+                       Assert.Equal("tres", IO.File.ReadAllText(arquivos(2)))
+                       TextoCorrente.Focus()
+                       p.FecharToolStripMenuItem.PerformClick()
+                       Assert.Equal(0, p.Tabs.TabCount)
+                       Assert.Equal(Versao, p.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CtrlTabPassaParaAProximaAbaEVoltaAPrimeira()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       AddNovaTab()
+                       AddNovaTab()
+                       p.Tabs.SelectedIndex = p.Tabs.TabCount - 2
+                       Dim pressiona = Sub() p.GetType().GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p, {New KeyEventArgs(Keys.Tab Or Keys.Control)})
+                       pressiona()
+                       Assert.Equal(p.Tabs.TabCount - 1, p.Tabs.SelectedIndex)
+                       pressiona()
+                       Assert.Equal(0, p.Tabs.SelectedIndex)
+                   End Sub)
+    End Sub
 End Class
