@@ -504,7 +504,9 @@ Module Module1
         procStartInfo.UseShellExecute = True
 
         procStartInfo.FileName = "explorer.exe"
-        procStartInfo.Arguments = Url
+        ' One quoted argument, so that spaces and backslashes stay in it; a trailing backslash is
+        ' doubled so that it does not escape the closing quote.
+        procStartInfo.Arguments = """" & Url & IIf(Url.EndsWith("\"), "\", "") & """"
         Process.Start(procStartInfo)
 
     End Sub

@@ -459,6 +459,7 @@ Partial Public Class Principal
 #End Region
 
     Private Sub PreviewexternoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PreviewexternoToolStripMenuItem.Click
+        If Tabs.SelectedTab Is Nothing OrElse TabWeb() Then Exit Sub
         Dim browserPath = GetDefaultBrowserPath()
         Dim filePath As String = AnalisaURLPreview(IDTabAtual())
 

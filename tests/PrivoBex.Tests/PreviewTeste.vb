@@ -55,23 +55,26 @@ Public Class PreviewTeste
     End Sub
 
     <Fact>
-    Public Sub PhpGravadoAbrePeloServidorPhpLocal()
+    Public Sub PhpGravadoAbrePeloServidorPhpLocalDaPastaDoDocumento()
         NoPrograma(Sub()
-                       Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), "preview.php")
-                       IO.File.WriteAllText(arquivo, "<?php echo 2 + 3;")
                        Try
-                           Dim web = Previa(Principal(), "<?php echo 2 + 3;", arquivo)
-                           Assert.Equal("http://127.0.0.1:57680/preview.php", web.Source.ToString)
-                           Dim resposta As String = Nothing
-                           For tentativa = 1 To 50
-                               Try
-                                   resposta = New Net.WebClient().DownloadString(web.Source)
-                                   Exit For
-                               Catch ex As Net.WebException
-                                   Threading.Thread.Sleep(100)
-                               End Try
+                           For Each site In {"site1", "site2"}
+                               Dim arquivo = IO.Path.Combine(IO.Path.GetTempPath(), site, site & ".php")
+                               IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(arquivo))
+                               IO.File.WriteAllText(arquivo, "<?php echo '" & site & "', 2 + 3;")
+                               Dim web = Previa(Principal(), "<?php echo 2 + 3;", arquivo)
+                               Assert.Equal("http://127.0.0.1:57680/" & site & ".php", web.Source.ToString)
+                               Dim resposta As String = Nothing
+                               For tentativa = 1 To 50
+                                   Try
+                                       resposta = New Net.WebClient().DownloadString(web.Source)
+                                       Exit For
+                                   Catch ex As Net.WebException
+                                       Threading.Thread.Sleep(100)
+                                   End Try
+                               Next
+                               Assert.Equal(site & "5", resposta)
                            Next
-                           Assert.Equal("5", resposta)
                        Finally
                            For Each servidor In Diagnostics.Process.GetProcessesByName("PrivoBex6-php")
                                servidor.Kill()
@@ -79,4 +82,45 @@ Public Class PreviewTeste
                        End Try
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PreviewExternoNumaAbaDePreviewNaoFalha()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       Previa(p, "<p>x</p>")
+                       p.PreviewexternoToolStripMenuItem.PerformClick()
+                       Assert.True(TabWeb())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub URLOpenEntregaOCaminhoInteiroAoExplorer()
+        NoPrograma(Sub()
+                       Principal()
+                       Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "abre url")
+                       Dim saida = IO.Path.Combine(pasta, "aberto.txt")
+                       Dim xdg = IO.Path.Combine(pasta, "xdg-open")
+                       IO.Directory.CreateDirectory(pasta)
+                       IO.File.WriteAllText(xdg, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & saida & """" & vbLf)
+                       Diagnostics.Process.Start("chmod", "+x """ & xdg & """").WaitForExit()
+                       Dim caminho = Environment.GetEnvironmentVariable("PATH")
+                       Environment.SetEnvironmentVariable("PATH", pasta & ":" & caminho)
+                       Dim aberto = Function(Url As String)
+                                        IO.File.Delete(saida)
+                                        URLOpen(Url)
+                                        For tentativa = 1 To 50
+                                            If IO.File.Exists(saida) Then Return IO.File.ReadAllText(saida)
+                                            Threading.Thread.Sleep(100)
+                                        Next
+                                        Return Nothing
+                                    End Function
+                       Try
+                           Assert.True(IO.Directory.Exists(aberto(CaminhoDados)), CaminhoDados)
+                           Assert.Equal("https://www.fotor.com/", aberto("https://www.fotor.com/"))
+                       Finally
+                           Environment.SetEnvironmentVariable("PATH", caminho)
+                       End Try
+                   End Sub)
+    End Sub
+
 End Class
