@@ -667,6 +667,7 @@ Partial Class Comandos
         Me.Saida.Size = New System.Drawing.Size(635, 73)
         Me.Saida.TabIndex = 0
         Me.Saida.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Saida.UseMnemonic = False
         '
         'Cancela
         '

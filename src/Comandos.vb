@@ -307,7 +307,7 @@ Public Class Comandos
                     Else
                         ' Double quotes in the value are replaced so they cannot end the quoted
                         ' attribute early.
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo(vAtr) & "=" & Chr(34) & vEncontra(0).Text.Replace(Chr(34), "&&quot;") & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo(vAtr) & "=" & Chr(34) & vEncontra(0).Text.Replace(Chr(34), "&quot;") & Chr(34)
                     End If
                 End If
             End If
@@ -463,7 +463,7 @@ Public Class Comandos
                     ' InStr is 1-based, so vFIND - 1 is the indent width. For "    <div>", vFIND
                     ' is 5 and the indent is 4 spaces. On a blank line the caret column is used
                     ' instead.
-                    vFIND = InStr(TextoCorrente.Lines(vRetPos(0) - 1), vRetStr)
+                    vFIND = InStr(TextoCorrente.Lines(vRetPos(0) - 1).Replace(Chr(9), " "), vRetStr)
                 Else
                     vFIND = vRetPos(1)
                 End If
@@ -537,6 +537,8 @@ Public Class Comandos
                         If Fechar Then TextoCorrente.SelectionStart -= Comando.Length + 3
                         If EntreLinha Then TextoCorrente.SelectionStart -= vColunaRetorna + 1
                     End If
+                    ' Mono's text box selects its last selection length again wherever the caret is set.
+                    TextoCorrente.SelectionLength = 0
                 End If
             End If
             'Fora do If para não quebrar o posicionamento como padrão

@@ -87,6 +87,7 @@ Module Module1
         If FormatoCompleto Then
 
             Dim FCom As New Comandos
+            Dim Antes As String = TextoCorrente.Text, PosAntes As Integer = TextoCorrente.SelectionStart
 
             Try
                 FCom.Comando = Tag
@@ -101,6 +102,7 @@ Module Module1
                 ' the error box is closed.
                 If FCom.ShowDialog() = DialogResult.OK Then
                     TextoCorrente.Modified = True
+                    GuardaDesfazer(Antes, PosAntes)
                 End If
             End Try
 
@@ -178,7 +180,7 @@ Module Module1
                 ' InStr returns the 1-based position of the trimmed content, which is the indent
                 ' width plus one. For "    <div>" it gives 5, and StrDup(Coluna - 1) later repeats
                 ' 4 indent characters.
-                Coluna = InStr(TextoCorrente.Lines(Dados(0) - 1), linha)
+                Coluna = InStr(TextoCorrente.Lines(Dados(0) - 1).Replace(ControlChars.Tab, IIf(My.Settings.TabCharTab, vbTab, " ")), linha)
             Else
                 ' On a blank line the caret column stands in for the indent.
                 Coluna = Dados(1)
@@ -190,6 +192,7 @@ Module Module1
             Coluna = ColunaFixa
         End If
 
+        Dim Antes As String = TextoCorrente.Text, PosAntes As Integer = TextoCorrente.SelectionStart
         Try
             Dim Atual As String = TextoCorrente.SelectedText
             If Ini = vbLf Then
@@ -214,6 +217,7 @@ Module Module1
             End If
         Catch ex As Exception
         End Try
+        GuardaDesfazer(Antes, PosAntes)
 
 
         TextoCorrente.Modified = True
@@ -274,6 +278,8 @@ Module Module1
         If (e.Control AndAlso e.Shift) And (e.KeyValue = Keys.Oemcomma OrElse e.KeyValue = Keys.OemPeriod OrElse e.KeyValue = Keys.Insert) Then
             e.SuppressKeyPress = True
         End If
+        ' Mono's text box types its own tab on KeyDown; the tab or the spaces come from KeyPress.
+        If e.KeyCode = Keys.Tab And Not e.Control Then e.Handled = True
         If e.KeyCode = Keys.Return Then
             NovoTextoKeyIns(vbLf, "", Nothing, 0)
             ' This suppression stops the control's own newline, so only the indented one from
@@ -369,8 +375,19 @@ Module Module1
         If Principal.ActiveControl.Name = "Tabs" Then
             TextoCorrente.Focus()
         End If
+        Dim Antes As String = TextoCorrente.Text, PosAntes As Integer = TextoCorrente.SelectionStart
         TextoCorrente.SelectedText = Texto
+        GuardaDesfazer(Antes, PosAntes)
         TextoCorrente.Modified = True
+    End Sub
+
+    ' Mono's RichTextBox undoes only part of a replaced selection, so an insertion keeps the whole
+    ' text from before it for Desfazer, as the text tools do.
+    Public Sub GuardaDesfazer(Antes As String, PosAntes As Integer)
+        ManualUndo = Antes
+        ManualUndoPos = PosAntes
+        ManualRedo = TextoCorrente.Text
+        ManualRedoPos = TextoCorrente.SelectionStart
     End Sub
 
     Public Sub InsereTagSimples(Tag As String, Optional Fechar As Boolean = True, Optional EntreLinha As Boolean = False)
@@ -406,13 +423,14 @@ Module Module1
         Dim Coluna As Integer
         Try
             If linha <> "" Then
-                Coluna = InStr(TextoCorrente.Lines(Dados(0) - 1), linha)
+                Coluna = InStr(TextoCorrente.Lines(Dados(0) - 1).Replace(vbTab, IIf(My.Settings.TabCharTab, vbTab, " ")), linha)
             Else
                 Coluna = Dados(1)
             End If
         Catch ex As Exception
         End Try
 
+        Dim Antes As String = TextoCorrente.Text
         TextoCorrente.SelectedText = "<" & ComandoMaiusculo(Tag) & ">" & IIf(EntreLinha, vbLf & StrDup(Coluna - 1, IIf(My.Settings.TabCharTab, vbTab, " ")), "") & IIf(DadoAtual <> "", TextoCorrente.SelectedText, "") & IIf(EntreLinha, vbLf & StrDup(Coluna - 1, IIf(My.Settings.TabCharTab, vbTab, " ")), "") & IIf(Fechar, "</" & ComandoMaiusculo(Tag) & ">", "")
 
         TextoCorrente.Refresh()
@@ -434,7 +452,10 @@ Module Module1
                 If Fechar Then TextoCorrente.SelectionStart -= Tag.Length + 3
                 If EntreLinha Then TextoCorrente.SelectionStart -= Tag.Length + 1
             End If
+            ' Mono's text box selects its last selection length again wherever the caret is set.
+            TextoCorrente.SelectionLength = 0
         End If
+        GuardaDesfazer(Antes, Selstart)
 
         TextoCorrente.Modified = True
     End Sub

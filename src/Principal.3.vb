@@ -353,7 +353,8 @@ Partial Public Class Principal
         ' takes the window handle, and 0 releases it.
         LockWindowUpdate(Handle)
         ' A text tool's own undo comes first: under Mono the RichTextBox undoes only part of a
-        ' replaced selection.
+        ' replaced selection. It is dropped once a later edit changed the text it left.
+        If ManualRedo <> "" And TextoCorrente.Text <> ManualRedo Then ManualUndo = ""
         If TextoCorrente.CanUndo And ManualUndo = "" Then
             TextoCorrente.Undo()
             ' The view only scrolls when the restored caret is off screen, so an undo in view does
