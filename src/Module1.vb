@@ -362,7 +362,8 @@ Module Module1
             End If
 
         Next
-        myFontesAtual = New Font(FamiliaToUse, 11)
+        ' By name, as the saved setting is read: Mono's RichTextBox finds no private family.
+        myFontesAtual = New Font(FamiliaToUse.Name, 11)
 
     End Sub
 

@@ -281,11 +281,17 @@ Partial Public Class Principal
             Exit Sub
         End If
         Dim Colar As String
-        If GetAsyncKeyState(Keys.RControlKey) Then 'Força uso de CTRL+V em CTRL+SHIFT+V para IDEs que usem o padrão Ctrl Shift C e V para Cola de Bloco
-            Colar = Clipboard.GetText(TextDataFormat.Text)
-        Else
-            Colar = Clipboard.GetText(TextDataFormat.UnicodeText)
-        End If
+        ' Once this program has copied, Mono reads text from another program as a saved .NET object
+        ' and fails; nothing is pasted then.
+        Try
+            If GetAsyncKeyState(Keys.RControlKey) Then 'Força uso de CTRL+V em CTRL+SHIFT+V para IDEs que usem o padrão Ctrl Shift C e V para Cola de Bloco
+                Colar = Clipboard.GetText(TextDataFormat.Text)
+            Else
+                Colar = Clipboard.GetText(TextDataFormat.UnicodeText)
+            End If
+        Catch ex As Runtime.Serialization.SerializationException
+            Exit Sub
+        End Try
         ' Bullet characters from pasted rich text become "- " list markers.
         Colar = Colar.Replace("•", "- ").Replace("◦", "- ")
         ' Each tab becomes TabSize copies of the indent character. For example, TabSize 4 with

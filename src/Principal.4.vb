@@ -183,7 +183,7 @@ Partial Public Class Principal
                 ' Each entry is converted to Integer as it is stored. A non-numeric entry throws,
                 ' and the Catch keeps whatever colours were read before it.
                 For Each s As String In My.Settings.CustomCores.Split(","c)
-                    ReDim Preserve myCustomColors(myCount + 1)
+                    ReDim Preserve myCustomColors(myCount)
                     myCustomColors(myCount) = s
                     myCount = myCount + 1
                 Next
@@ -345,9 +345,21 @@ Partial Public Class Principal
 #End Region
 
 #Region "KeyUps"
+    ' Under Mono the combos' suggestion lists take the KeyDown and KeyUp of Enter, and only its
+    ' KeyPress arrives. Enter acts on KeyPress, and a KeyUp that still follows it does nothing.
+    Private EnterFeito As Boolean
+    Private Sub Combos_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Comandos.KeyPress, Templates.KeyPress
+        If e.KeyChar <> vbCr And e.KeyChar <> vbLf Then Exit Sub
+        Dim Tecla As New KeyEventArgs(If(e.KeyChar = vbLf Or My.Computer.Keyboard.CtrlKeyDown, Keys.Enter Or Keys.Control, Keys.Enter))
+        EnterFeito = False
+        If sender Is Comandos Then Comandos_KeyUp(sender, Tecla) Else Templates_KeyUp(sender, Tecla)
+        EnterFeito = True
+        e.Handled = True
+    End Sub
     Private Sub Comandos_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Comandos.KeyUp
         If Tabs.SelectedTab Is Nothing OrElse TabWeb() Then Exit Sub
-        If e.KeyValue = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And EnterFeito Then EnterFeito = False : Exit Sub
+        If e.KeyCode = Keys.Enter Then
             If Comandos.SelectedItem IsNot Nothing Then
                 ProcessaComando(Comandos.SelectedItem.ToString, True, False, True)
                 TextoCorrente.Focus()
@@ -363,7 +375,8 @@ Partial Public Class Principal
     End Sub
     Private Sub Templates_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Templates.KeyUp
         If Tabs.SelectedTab Is Nothing OrElse TabWeb() Then Exit Sub
-        If e.KeyValue = Keys.Enter And Templates.SelectedItem IsNot Nothing Then
+        If e.KeyCode = Keys.Enter And EnterFeito Then EnterFeito = False : Exit Sub
+        If e.KeyCode = Keys.Enter And Templates.SelectedItem IsNot Nothing Then
             Try
                 Dim th As String
                 Dim myMudaPosicao As Boolean = True
@@ -403,7 +416,8 @@ Partial Public Class Principal
                 ' again with its original length.
                 If myTextoSelect <> "" Then
                     TextoCorrente.SelectedText = myTextoSelect
-                    TextoCorrente.SelectionStart = myPOS
+                    ' Without <#> the text follows the template, at the caret.
+                    TextoCorrente.SelectionStart = IIf(myPOS > -1, myPOS, TextoCorrente.SelectionStart - myLenSelect)
                     TextoCorrente.SelectionLength = myLenSelect
                 End If
                 Arquivo.Close()

@@ -375,9 +375,9 @@ Partial Public Class Principal
         texto = TextoCorrente.Text
         Dim pos As Integer = TextoCorrente.SelectionStart
 
-        ' UrlDecode turns "+" back into a space and %xx escapes back into characters, so "a+b%26c"
-        ' becomes "a b&c".
-        OText = HttpUtility.UrlDecode(OText)
+        ' "+" turns back into a space and %xx escapes back into characters, so "a+b%26c" becomes
+        ' "a b&c". Characters that are not escaped stay as they are.
+        OText = Uri.UnescapeDataString(OText.Replace("+", " "))
 
         If Not OText = texto Then
             If TextoCorrente.SelectionLength = 0 Then

@@ -233,7 +233,8 @@ Partial Public Class Principal
                 ' around the full replacement.
                 ManualUndo = TextoCorrente.Text
                 ManualUndoPos = TextoCorrente.SelectionStart
-                TextoCorrente.Text = Replace(TextoCorrente.Text, ComboProcurar.Text, ComboSubstituir.Text, 1, -1, IIf(myComparer = StringComparison.Ordinal, CompareMethod.Binary, CompareMethod.Text))
+                ' Without case, letters match one by one, ordinally: "ss" never matches "ß".
+                TextoCorrente.Text = If(myComparer = StringComparison.Ordinal, Replace(TextoCorrente.Text, ComboProcurar.Text, ComboSubstituir.Text, 1, -1, CompareMethod.Binary), System.Text.RegularExpressions.Regex.Replace(TextoCorrente.Text, System.Text.RegularExpressions.Regex.Escape(ComboProcurar.Text), ComboSubstituir.Text.Replace("$", "$$"), System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.CultureInvariant))
                 ManualRedo = TextoCorrente.Text
                 ManualRedoPos = TextoCorrente.SelectionStart
 

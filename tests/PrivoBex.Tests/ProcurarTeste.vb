@@ -20,6 +20,13 @@ Public Class ProcurarTeste
                        Assert.Equal("Casa lar CASA", TextoCorrente.Text)
                        Assert.Equal("casa" & vbTab & "lar", Global.PrivoBex.My.Settings.Procurar(0))
                        p.ProcurarCaso.PerformClick()
+                       TextoCorrente.Text = "Straße STRASSE"
+                       p.ComboProcurar.Text = "strasse"
+                       p.ComboSubstituir.Text = "rua"
+                       Using Responde("Yes")
+                           p.ButSubstTodos.PerformClick()
+                       End Using
+                       Assert.Equal("Straße rua", TextoCorrente.Text)
                    End Sub)
     End Sub
 End Class

@@ -38,6 +38,31 @@ Module Programa
         If Erro IsNot Nothing Then Throw New Exception(Erro.Message, Erro)
     End Sub
 
+    ''' <summary>Types the character into a toolbar combo, as the keyboard does.</summary>
+    Public Sub Tecla(Combo As ToolStripComboBox, Caractere As Char)
+        GetType(ToolStripControlHost).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {New KeyPressEventArgs(Caractere)})
+    End Sub
+
+    ''' <summary>Clicks the button with this text in the modal dialog that the code opens next.</summary>
+    Public Function Responde(Botao As String) As IDisposable
+        Dim relogio As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler relogio.Tick, Sub()
+                                     For Each janela In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                         Dim alvo = Controles(janela).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Botao)
+                                         If alvo IsNot Nothing Then
+                                             relogio.Stop()
+                                             alvo.PerformClick()
+                                         End If
+                                     Next
+                                 End Sub
+        relogio.Start()
+        Return relogio
+    End Function
+
+    Private Function Controles(Pai As Control) As IEnumerable(Of Control)
+        Return Pai.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Controles(c)))
+    End Function
+
     ''' <summary>The program's main form, loaded once as the program loads it.</summary>
     Public Function Principal() As Principal
         Dim p = Global.PrivoBex.My.MyProject.Forms.Principal

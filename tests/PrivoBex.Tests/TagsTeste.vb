@@ -76,4 +76,15 @@ Public Class TagsTeste
                        Assert.StartsWith("<div title=""diga &quot;oi&quot;"">", TextoCorrente.Text)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CtrlEnterNoComboDeComandosInsereATagSimples()
+        NoPrograma(Sub()
+                       Dim p = Principal()
+                       AddNovaTab()
+                       p.Comandos.Text = "section"
+                       Tecla(p.Comandos, vbLf)
+                       Assert.Equal("<section></section>", TextoCorrente.Text)
+                   End Sub)
+    End Sub
 End Class
