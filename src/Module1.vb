@@ -192,7 +192,8 @@ Module Module1
             Coluna = ColunaFixa
         End If
 
-        Dim Antes As String = TextoCorrente.Text, PosAntes As Integer = TextoCorrente.SelectionStart
+        ' A typed pair keeps no text for Desfazer: NovoTextoKey drops it after every key.
+        Dim Antes As String = If(e Is Nothing, TextoCorrente.Text, ""), PosAntes As Integer = TextoCorrente.SelectionStart
         Try
             Dim Atual As String = TextoCorrente.SelectedText
             If Ini = vbLf Then
@@ -217,7 +218,7 @@ Module Module1
             End If
         Catch ex As Exception
         End Try
-        GuardaDesfazer(Antes, PosAntes)
+        If e Is Nothing Then GuardaDesfazer(Antes, PosAntes)
 
 
         TextoCorrente.Modified = True
