@@ -508,9 +508,9 @@ Public Class Comandos
                     If Fechar Then
                         If EntreLinha Then
                             ' The caret ends after the inserted markup, so it steps back over the
-                            ' closing tag ("</" + name + ">" = Length + 3) and the wrapped text.
-                            ' For "b" around "abc", that is 4 + 3 = 7, which lands on "a".
-                            TextoCorrente.SelectionStart -= vTxt.Length + Comando.Length + 4
+                            ' closing tag ("</" + name + ">" = Length + 3), the LF plus indent
+                            ' (vColunaRetorna characters) and the wrapped text.
+                            TextoCorrente.SelectionStart -= vTxt.Length + Comando.Length + 3 + vColunaRetorna
                         Else
                             TextoCorrente.SelectionStart -= vTxt.Length + Comando.Length + 3
                         End If
@@ -563,9 +563,11 @@ Public Class Comandos
             cmbEdit.DropDownStyle = ComboBoxStyle.DropDown
             cmbEdit.AutoCompleteSource = AutoCompleteSource.ListItems
             cmbEdit.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+            RemoveHandler CType(e.Control, ComboBox).PreviewKeyDown, AddressOf GridCell_KeyDown
             AddHandler CType(e.Control, ComboBox).PreviewKeyDown, AddressOf GridCell_KeyDown
         End If
         If e.Control.GetType.FullName = "System.Windows.Forms.DataGridViewTextBoxEditingControl" Then
+            RemoveHandler CType(e.Control, TextBox).PreviewKeyDown, AddressOf GridCell_KeyDown
             AddHandler CType(e.Control, TextBox).PreviewKeyDown, AddressOf GridCell_KeyDown
         End If
     End Sub
@@ -576,9 +578,11 @@ Public Class Comandos
             cmbEdit.DropDownStyle = ComboBoxStyle.DropDown
             cmbEdit.AutoCompleteSource = AutoCompleteSource.ListItems
             cmbEdit.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+            RemoveHandler CType(e.Control, ComboBox).PreviewKeyDown, AddressOf GridCell_KeyDown
             AddHandler CType(e.Control, ComboBox).PreviewKeyDown, AddressOf GridCell_KeyDown
         End If
         If e.Control.GetType.FullName = "System.Windows.Forms.DataGridViewTextBoxEditingControl" Then
+            RemoveHandler CType(e.Control, TextBox).PreviewKeyDown, AddressOf GridCell_KeyDown
             AddHandler CType(e.Control, TextBox).PreviewKeyDown, AddressOf GridCell_KeyDown
         End If
     End Sub
@@ -644,7 +648,7 @@ Public Class Comandos
         OpenFileDialog1.Title = "Selecionar arquivo"
         If Not Parametros(Atributos.Text & ".filtro") Is Nothing Then
             OpenFileDialog1.Filter = Parametros(Atributos.Text & ".filtro")
-            OpenFileDialog1.FilterIndex = OpenFileDialog1.Filter.Length
+            OpenFileDialog1.FilterIndex = OpenFileDialog1.Filter.Split("|").Length \ 2
         Else
             OpenFileDialog1.Filter = "Arquivos HTML (*.html,*.htm)|*.html;*.htm|Arquivos PHP (*.php)|*.php|Arquivos ASP (*.asp)|*.asp|Todos os Arquivos|*.*"
         End If
@@ -680,9 +684,10 @@ Public Class Comandos
                         vWidth = vWebp.Width
                         vHeight = vWebp.Height
                     Else
-                        Dim vObjImg As New Bitmap(OpenFileDialog1.FileName)
-                        vWidth = vObjImg.Width
-                        vHeight = vObjImg.Height
+                        Using vObjImg As New Bitmap(OpenFileDialog1.FileName)
+                            vWidth = vObjImg.Width
+                            vHeight = vObjImg.Height
+                        End Using
                     End If
                     ' ImgWidthHeight 1 writes HTML attributes, 0 writes style rows, and 2 writes
                     ' both.
@@ -761,7 +766,7 @@ Public Class Comandos
         OpenFileDialog1.Title = "Selecionar imagem"
         If Not Parametros(Atributos.Text & ".filtro") Is Nothing Then
             OpenFileDialog1.Filter = Parametros(Atributos.Text & ".filtro")
-            OpenFileDialog1.FilterIndex = OpenFileDialog1.Filter.Length
+            OpenFileDialog1.FilterIndex = OpenFileDialog1.Filter.Split("|").Length \ 2
         Else
             OpenFileDialog1.Filter = "Arquivos PNG (*.png)|*.png|Arquivos JPG (*.jpg,*.jpeg)|*.jpg;*.jpeg|Arquivos WEBP (*.webp)|*.webp|Arquivos GIF (*.gif)|*.gif|Todos os Arquivos|*.*"
         End If

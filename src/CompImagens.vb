@@ -141,6 +141,8 @@ Public Class CompImagens
                     RadioWebp.Checked = True
                 Case "png"
                     RadioPng.Checked = True
+                    ' Checked does not raise Click, which turns the quality off for PNG.
+                    RadioPng_Click(sender, e)
                 Case "jpg"
                     RadioJpg.Checked = True
                 Case Else

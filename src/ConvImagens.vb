@@ -137,13 +137,13 @@ Public Class ConvImagens
 
                 ' The output path is the input with its extension swapped, e.g. "C:\img\foto.png"
                 ' with WEBP becomes "C:\img\foto.webp"; an existing file there is overwritten.
-                If ConvertToFormat(CStr(ArqVarrer), CStr(ArqVarrer).Replace(IO.Path.GetExtension(CStr(ArqVarrer)), "." & extensao), formato, Qualidade.Value) = True Then
+                If ConvertToFormat(CStr(ArqVarrer), IO.Path.ChangeExtension(CStr(ArqVarrer), extensao), formato, Qualidade.Value) = True Then
                     ' Sizes are recorded only when the report is wanted; the three lists grow
                     ' together, so index n refers to the same file in each.
                     If ChkRelatorio.Checked = True Then
                         ArqConvertidos.Add(CStr(ArqVarrer))
                         Dim Info1 As New FileInfo(CStr(ArqVarrer))
-                        Dim Info2 As New FileInfo(CStr(ArqVarrer).Replace(IO.Path.GetExtension(CStr(ArqVarrer)), "." & extensao))
+                        Dim Info2 As New FileInfo(IO.Path.ChangeExtension(CStr(ArqVarrer), extensao))
 
                         TamOrig.Add(Info1.Length)
                         TamNovo.Add(Info2.Length)
@@ -151,7 +151,7 @@ Public Class ConvImagens
 
                     ' When the output path equals the input ignoring case, the file just written
                     ' is the original, so deleting it would lose the only copy.
-                    If ChkExcluir.Checked = True AndAlso Not String.Equals(CStr(ArqVarrer), CStr(ArqVarrer).Replace(IO.Path.GetExtension(CStr(ArqVarrer)), "." & extensao), StringComparison.OrdinalIgnoreCase) Then
+                    If ChkExcluir.Checked = True AndAlso Not String.Equals(CStr(ArqVarrer), IO.Path.ChangeExtension(CStr(ArqVarrer), extensao), StringComparison.OrdinalIgnoreCase) Then
                         Try
                             File.Delete(CStr(ArqVarrer))
                         Catch ex As Exception

@@ -452,7 +452,7 @@ Module Module1
                 ' For "p" with no selection, "<p></p>" is inserted and the caret moves back 4,
                 ' ending between the tags.
                 If Fechar Then TextoCorrente.SelectionStart -= Tag.Length + 3
-                If EntreLinha Then TextoCorrente.SelectionStart -= Tag.Length + 1
+                If EntreLinha Then TextoCorrente.SelectionStart -= Coluna
             End If
             ' Mono's text box selects its last selection length again wherever the caret is set.
             TextoCorrente.SelectionLength = 0
@@ -470,6 +470,7 @@ Module Module1
         ' The display time grows with the text: 20 characters give 20 * 90 + 2500 = 4300 ms, and
         ' 9300 ms when MaisLongo is set. The minimum of 2500 keeps the interval above zero.
         TimerLimpaStatus.Interval = Texto.Length * 90 + 2500 + micro
+        RemoveHandler TimerLimpaStatus.Tick, AddressOf SetStatusClean
         AddHandler TimerLimpaStatus.Tick, AddressOf SetStatusClean
         TimerLimpaStatus.Start()
     End Sub

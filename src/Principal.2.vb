@@ -16,7 +16,8 @@ Partial Public Class Principal
       ' being created. It stays minimized, as the designer leaves it, while it loads.
       ' The named mutex is shared across processes, and the zero timeout makes the check return at
       ' once. A second copy shows the message and closes before anything is loaded or deleted.
-      Dim Instancia As New Mutex(initiallyOwned:=True, name:="PrivoBex6")
+      ' Static keeps the mutex alive, and held, for as long as this copy runs.
+      Static Instancia As New Mutex(initiallyOwned:=True, name:="PrivoBex6")
       If Not Instancia.WaitOne(0, exitContext:=False) Then
         MessageBox.Show("Outra instância do PrivoBex 6 já está sendo executada.", "PrivoBex 6", MessageBoxButtons.OK, MessageBoxIcon.Error)
         ' Every startup abort in this method sets iniClose before calling Close().

@@ -26,6 +26,8 @@ Partial Public Class Principal
                 My.Settings.UltimoProjeto = ""
                 Exit Sub
             End If
+            ' The file is read first, so a project that cannot be read changes nothing.
+            Dim projeto() As String = File.ReadAllText($"{CaminhoDados}Projetos\{sender}.fpj").Split({vbCrLf}, StringSplitOptions.None)
             ' Only one project stays checked. Separators are skipped because they are not
             ' ToolStripMenuItem, and the cast would throw on them.
             For Each projetoAtual As Object In ProjetosToolStripMenuItem.DropDownItems
@@ -34,7 +36,6 @@ Partial Public Class Principal
                 End If
             Next
             CType(sender, ToolStripMenuItem).Checked = True
-            Dim projeto() As String = File.ReadAllText($"{CaminhoDados}Projetos\{sender}.fpj").Split({vbCrLf}, StringSplitOptions.None)
             ProjetoCaminho = projeto(0)
             ProjetoURL = projeto(1)
             If ProjetoURL <> "" AndAlso ProjetoURL.Substring(ProjetoURL.Length - 1) <> "/" Then
@@ -310,7 +311,7 @@ Partial Public Class Principal
         ' and no status is shown.
         Try
             If TypeOf ActiveControl Is ComboBox Then
-                Clipboard.SetText(CType(ActiveControl, ComboBox).Text)
+                Clipboard.SetText(CType(ActiveControl, ComboBox).SelectedText)
             Else
                 Clipboard.SetText(TextoCorrente.SelectedText)
                 SetStatus("Copiar", False)

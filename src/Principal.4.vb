@@ -213,8 +213,8 @@ Partial Public Class Principal
         Dim myLinha As String = InputBox("Ir para qual linha (1-" & TextoCorrente.Lines.Length & ")?",
                        "Ir para Linha", CStr(info(0)))
         ' The accepted range is 1 to Lines.Length. Decimal input passes IsNumeric and is rounded
-        ' by CInt.
-        If IsNumeric(myLinha) AndAlso (CInt(myLinha) > 0 And CInt(myLinha) < TextoCorrente.Lines.Length + 1) Then
+        ' as CInt rounds it; the range is checked before CInt, which overflows on huge numbers.
+        If IsNumeric(myLinha) AndAlso (Math.Round(CDbl(myLinha)) > 0 And Math.Round(CDbl(myLinha)) < TextoCorrente.Lines.Length + 1) Then
             ' GetFirstCharIndexFromLine counts lines from zero, while the user counts from one.
             TextoCorrente.SelectionStart = TextoCorrente.GetFirstCharIndexFromLine(CInt(myLinha) - 1)
             TextoCorrente.SelectionLength = 0
@@ -386,7 +386,7 @@ Partial Public Class Principal
                 Dim myLenSelect As Integer = TextoCorrente.SelectionLength
                 ' Templates are read as UTF-8 from the Templates folder under CaminhoDados, using
                 ' the item name plus ".ftm".
-                Dim Arquivo As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(CaminhoDados & "Templates\" & Templates.SelectedItem.ToString & ".ftm", System.Text.Encoding.UTF8)
+                Using Arquivo As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(CaminhoDados & "Templates\" & Templates.SelectedItem.ToString & ".ftm", System.Text.Encoding.UTF8)
                 Do
                     th = Arquivo.ReadLine
 
@@ -420,7 +420,7 @@ Partial Public Class Principal
                     TextoCorrente.SelectionStart = IIf(myPOS > -1, myPOS, TextoCorrente.SelectionStart - myLenSelect)
                     TextoCorrente.SelectionLength = myLenSelect
                 End If
-                Arquivo.Close()
+                End Using
             Catch ex As Exception
                 MsgBox("Ocorreu um erro ao carregar o template, verifique o arquivo.", MsgBoxStyle.Critical, "Template")
             End Try

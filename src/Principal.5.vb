@@ -207,7 +207,7 @@ Partial Public Class Principal
             OText = OText.Replace(carac(i), changes(i))
         Next
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -250,7 +250,7 @@ Partial Public Class Principal
         ' becomes "&amp;". Running it twice encodes the ampersands again.
         OText = HttpUtility.HtmlEncode(OText)
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -293,7 +293,7 @@ Partial Public Class Principal
         ' comes back unchanged.
         OText = HttpUtility.HtmlDecode(OText)
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -337,7 +337,7 @@ Partial Public Class Principal
         ' result on a single line.
         OText = HttpUtility.UrlEncode(OText)
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -379,7 +379,7 @@ Partial Public Class Principal
         ' "a b&c". Characters that are not escaped stay as they are.
         OText = Uri.UnescapeDataString(OText.Replace("+", " "))
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -512,7 +512,7 @@ Partial Public Class Principal
         Dim pos As Integer = TextoCorrente.SelectionStart
         OText = UCase(OText)
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else
@@ -552,7 +552,7 @@ Partial Public Class Principal
 
         OText = LCase(OText)
 
-        If Not OText = texto Then
+        If Not OText = IIf(TextoCorrente.SelectionLength = 0, texto, TextoCorrente.SelectedText) Then
             If TextoCorrente.SelectionLength = 0 Then
                 TextoCorrente.Text = OText
             Else

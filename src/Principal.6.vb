@@ -285,7 +285,7 @@ Partial Public Class Principal
                         HistoricoAdd(savepath)
                         SetStatus("Documento gravado")
                     Catch ex As Exception
-                        MsgBox("Ocorreu um erro ao tentar gravar o arquivo " & DocCaminho.Item(IDTabAtual()) & ", verifique se o local é válido e se você tem direito de gravação.", vbCritical, "Erro ao gravar")
+                        MsgBox("Ocorreu um erro ao tentar gravar o arquivo " & savepath & ", verifique se o local é válido e se você tem direito de gravação.", vbCritical, "Erro ao gravar")
                         ' Leaving here skips the settings update below, so a failed write is never
                         ' remembered as the last save location.
                         Exit Sub

@@ -296,7 +296,7 @@ Partial Public Class Principal
 
         ' 2. Checar quais são compatíveis
         Dim fileListOK As New List(Of String)
-        For Each myFile In fileList
+        For Each myFile In fileListFull
             Try
                 If IO.File.Exists(myFile) AndAlso IO.Path.GetExtension(myFile) <> "" AndAlso
                         extensoesPermitidas.Contains(IO.Path.GetExtension(myFile).Substring(1).ToLower) Then
@@ -364,12 +364,12 @@ Partial Public Class Principal
                     ' Create the Part
                     Dim PackPart As PackagePart = zipFile.CreatePart(partUri, System.Net.Mime.MediaTypeNames.Text.Plain, CompressionOption.Maximum)
                     ' Fix para Latin1 writing
-                    Dim content As Byte() = Unicode.GetBytes(MyText.Text)
+                    ' Each document is written in its own encoding, as Salvar writes it: Latin-1
+                    ' for a tab marked Latin-1, else UTF-8. For example, "Aé" becomes 41 E9 in
+                    ' Latin-1 and 41 C3 A9 in UTF-8, and "€" keeps its three UTF-8 bytes.
+                    Dim content As Byte() = CType(IIf(MyText.Tag Is Nothing, New System.Text.UTF8Encoding(False), GetEncoding("ISO-8859-1")), System.Text.Encoding).GetBytes(MyText.Text)
                     Dim newContent As Byte()
-                    ' UnicodeEncoding gives two bytes per character, low byte first. Dropping
-                    ' every zero byte leaves one byte per character for text made only of
-                    ' characters up to U+00FF, which is the Latin-1 layout. For example, "Aé"
-                    ' becomes 41 00 E9 00, which becomes 41 E9.
+                    ' Only NUL characters give zero bytes in these encodings, and they are left out.
                     newContent = content.Where(Function(b) b <> 0).ToArray
                     ' Write to Part
                     PackPart.GetStream().Write(newContent, 0, newContent.Length)

@@ -142,7 +142,7 @@ Partial Public Class Principal
         ' which skips the PHP server. Relative or malformed values are ignored.
         Dim matches As Match = Regex.Match(TextoCorrente.Text, "<LINK(.*)REL=""canonical""(.*)HREF=""(.*)""(.*)>", RegexOptions.IgnoreCase)
         If matches IsNot Match.Empty Then 'Há um canonical 
-            matches = Regex.Match(matches.Value, "HREF=""(.*)"">", RegexOptions.IgnoreCase)
+            matches = Regex.Match(matches.Value, "HREF=""([^""]*)""", RegexOptions.IgnoreCase)
             If Uri.IsWellFormedUriString(matches.Groups(1).ToString.Trim, UriKind.Absolute) Then 'Checa se é uma URL válida
                 urlUsar = matches.Groups(1).ToString.Trim
                 custom = True
@@ -151,7 +151,7 @@ Partial Public Class Principal
         ' Checked after the canonical link, so a valid privobex-url meta overrides it.
         matches = Regex.Match(TextoCorrente.Text, "<META(.*)NAME=""privobex-url""(.*)CONTENT=""(.*)"">", RegexOptions.IgnoreCase)
         If matches IsNot Match.Empty Then
-            matches = Regex.Match(matches.Value, "CONTENT=""(.*)"">", RegexOptions.IgnoreCase)
+            matches = Regex.Match(matches.Value, "CONTENT=""([^""]*)""", RegexOptions.IgnoreCase)
             If Uri.IsWellFormedUriString(matches.Groups(1).ToString.Trim, UriKind.Absolute) Then 'Checa se é uma URL válida
                 urlUsar = matches.Groups(1).ToString.Trim
                 custom = True
@@ -186,7 +186,8 @@ Partial Public Class Principal
                 End If
             End If
         End If
-        urlUsar = urlUsar.Replace("://", "<DPBB>").Replace("//", "/").Replace("\\", "\").Replace("<DPBB>", "://") 'remove pastas
+        ' A network path keeps its leading double backslash.
+        urlUsar = IIf(urlUsar.StartsWith("\\"), "\", "") & urlUsar.Replace("://", "<DPBB>").Replace("//", "/").Replace("\\", "\").Replace("<DPBB>", "://") 'remove pastas
         Return urlUsar
     End Function
 
@@ -470,7 +471,7 @@ Partial Public Class Principal
                 Process.Start(New ProcessStartInfo With {
                               .UseShellExecute = True,
                               .FileName = browserPath,
-                              .Arguments = filePath
+                              .Arguments = """" & filePath & """"
                               })
             Catch ex As Exception
                 URLOpen(filePath)

@@ -25,10 +25,10 @@ Partial Class Principal
         ' Network or read failures are swallowed, leaving the update state unchanged.
         Try
             Dim client As New HttpClient()
-            Dim response As HttpResponseMessage = client.GetAsync("https://www.update-server.example/download/update/?prg&v=" & My.Application.Info.Version.Major & "&s=" & My.Application.Info.Version.Minor & "&r=" & Revisao).Result
+            Dim response As HttpResponseMessage = Await client.GetAsync("https://www.update-server.example/download/update/?prg&v=" & My.Application.Info.Version.Major & "&s=" & My.Application.Info.Version.Minor & "&r=" & Revisao)
             ' On a non-success status, TemUpdate and the menu item keep their previous values.
             If response.IsSuccessStatusCode Then
-                Dim resultadoupd As String = response.Content.ReadAsStringAsync().Result
+                Dim resultadoupd As String = Await response.Content.ReadAsStringAsync()
                 ' Ordinal match on "VER"; the rest is the version text, so "VER2.1" shows "2.1".
                 If resultadoupd.StartsWith("VER", StringComparison.Ordinal) Then
                     SetStatus("Uma nova versão do PrivoBex está disponível: " & resultadoupd.Substring(3), True)

@@ -8,7 +8,8 @@ Public Class BackupTeste
         NoPrograma(Sub()
                        Dim p = Principal()
                        AddNovaTab()
-                       TextoCorrente.Text = "<p>guardado</p>"
+                       Dim texto = "<p>guardado " & ChrW(&H201C) & "já" & ChrW(&H201D) & " €</p>"
+                       TextoCorrente.Text = texto
                        Dim nome = p.Tabs.SelectedTab.Text.Replace(" ", "_")
                        Dim antes = IO.Directory.GetFiles(CaminhoDados & "Backups\")
                        p.FazerBackupManualToolStripMenuItem.PerformClick()
@@ -16,7 +17,7 @@ Public Class BackupTeste
                        Using pacote = Package.Open(zip, IO.FileMode.Open, IO.FileAccess.Read)
                            Dim parte = pacote.GetPart(New Uri("/" & nome & ".txt", UriKind.Relative))
                            Using leitor As New IO.StreamReader(parte.GetStream())
-                               Assert.Equal("<p>guardado</p>", leitor.ReadToEnd())
+                               Assert.Equal(texto, leitor.ReadToEnd())
                            End Using
                        End Using
                    End Sub)

@@ -23,4 +23,25 @@ Public Class ImagensTeste
             Assert.Equal(40, jpg.Info.Width)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ConversorTrocaSoAExtensaoDoNomeDoArquivo()
+        NoPrograma(Sub()
+                       Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "fotos.png")
+                       IO.Directory.CreateDirectory(pasta)
+                       IO.File.Delete(IO.Path.Combine(pasta, "a.webp"))
+                       IO.File.Delete(IO.Path.Combine(pasta, "sem extensao.webp"))
+                       Using conv As New ConvImagens
+                           conv.Show()
+                           conv.RadioWebp.PerformClick()
+                           conv.ImagemCaminho.Items.Add(Png(IO.Path.Combine(pasta, "a.png"), 4, 4))
+                           conv.ImagemCaminho.Items.Add(Png(IO.Path.Combine(pasta, "sem extensao"), 4, 4))
+                           Using Responde("OK")
+                               conv.Conclui.PerformClick()
+                           End Using
+                       End Using
+                       Assert.True(IO.File.Exists(IO.Path.Combine(pasta, "a.webp")))
+                       Assert.True(IO.File.Exists(IO.Path.Combine(pasta, "sem extensao.webp")))
+                   End Sub)
+    End Sub
 End Class

@@ -94,6 +94,45 @@ Public Class PreviewTeste
     End Sub
 
     <Fact>
+    Public Sub PreviewExternoEntregaOCaminhoComEspacosInteiroAoNavegador()
+        NoPrograma(Sub()
+                       Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "site com espaço")
+                       Dim arquivo = IO.Path.Combine(pasta, "a b.html")
+                       Dim saida = IO.Path.Combine(pasta, "navegado.txt")
+                       Dim navegador = IO.Path.Combine(pasta, "navegador")
+                       IO.Directory.CreateDirectory(pasta)
+                       IO.File.Delete(saida)
+                       IO.File.WriteAllText(arquivo, "<p>x</p>")
+                       IO.File.WriteAllText(navegador, "#!/bin/sh" & vbLf & "printf '%s|' ""$@"" > """ & saida & ".tmp""" & vbLf & "mv """ & saida & ".tmp"" """ & saida & """" & vbLf)
+                       Diagnostics.Process.Start("chmod", "+x """ & navegador & """").WaitForExit()
+                       Using chave = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("HTTP\shell\open\command")
+                           chave.SetValue("", """" & navegador & """ ""%1""")
+                       End Using
+                       Try
+                           Dim p = Principal()
+                           p.OpenHistorico(arquivo, EventArgs.Empty)
+                           p.PreviewexternoToolStripMenuItem.PerformClick()
+                           For tentativa = 1 To 50
+                               If IO.File.Exists(saida) Then Exit For
+                               Threading.Thread.Sleep(100)
+                           Next
+                           Assert.Equal(arquivo & "|", IO.File.ReadAllText(saida))
+                       Finally
+                           Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree("HTTP")
+                       End Try
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CaminhoDeRedeMantemAsDuasBarrasDoComeco()
+        NoPrograma(Sub()
+                       Using Responde("No")
+                           Assert.Equal("file://servidor/pasta/a.html", Previa(Principal(), "<p>x</p>", "\\servidor\pasta\a.html").Source.ToString)
+                       End Using
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub URLOpenEntregaOCaminhoInteiroAoExplorer()
         NoPrograma(Sub()
                        Principal()
