@@ -65,9 +65,9 @@ Public Class Comandos
         Catch ex As Exception
         End Try
         Try
-            Dim vParams() As String, vParam As String, vColEvento, vColEvento_Ent As DataGridViewComboBoxColumn,
-                vColEvAcao, vColEvAcao_Ent As DataGridViewTextBoxColumn, vColEstilo, vColEstilo_Ent As DataGridViewComboBoxColumn,
-                vColEstAcao, vColEstAcao_Ent As DataGridViewTextBoxColumn, vEvento, vEstilo As String
+            Dim vParams() As String, vParam As String, vColEvento As DataGridViewComboBoxColumn,
+                vColEvAcao As DataGridViewTextBoxColumn, vColEstilo As DataGridViewComboBoxColumn,
+                vColEstAcao As DataGridViewTextBoxColumn, vEvento, vEstilo As String
             Text = Parametros("titulo")
             If Not Parametros("parametros") Is Nothing Then
                 vParams = Parametros("parametros").Split(","c)
@@ -87,51 +87,47 @@ Public Class Comandos
                 Next
             End If
             'Eventos
-            vColEvento_Ent = New DataGridViewComboBoxColumn
-            With vColEvento_Ent
+            vColEvento = New DataGridViewComboBoxColumn
+            With vColEvento
                 .HeaderText = "Evento"
                 .Name = "EventoEvento"
                 .MaxDropDownItems = 12
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
             End With
-            vColEvento = vColEvento_Ent
             ' The items go in before the column joins its grid: under Mono, adding items to a
             ' column already in a grid throws.
             For Each vEvento In Eventos
                 vColEvento.Items.Add(vEvento)
             Next
             gEventos.Columns.Add(vColEvento)
-            vColEvAcao_Ent = New DataGridViewTextBoxColumn
-            With vColEvAcao_Ent
+            vColEvAcao = New DataGridViewTextBoxColumn
+            With vColEvAcao
                 .HeaderText = "Ação"
                 .Name = "EventoAcao"
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             End With
-            vColEvAcao = vColEvAcao_Ent
             gEventos.Columns.Add(vColEvAcao)
 
             'Estilos
-            vColEstilo_Ent = New DataGridViewComboBoxColumn
-            With vColEstilo_Ent
+            vColEstilo = New DataGridViewComboBoxColumn
+            With vColEstilo
                 .HeaderText = "Estilo"
                 .Name = "EstiloEstilo"
                 .MaxDropDownItems = 12
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                 .DisplayStyle = DataGridViewComboBoxDisplayStyle.ComboBox
             End With
-            vColEstilo = vColEstilo_Ent
             For Each vEstilo In Estilos
                 vColEstilo.Items.Add(vEstilo)
             Next
             gEstilos.Columns.Add(vColEstilo)
-            vColEstAcao_Ent = New DataGridViewTextBoxColumn
-            With vColEstAcao_Ent
+            vColEstAcao = New DataGridViewTextBoxColumn
+            With vColEstAcao
                 .HeaderText = "Ação"
                 .Name = "EstiloAcao"
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             End With
-            vColEstAcao = vColEstAcao_Ent
             gEstilos.Columns.Add(vColEstAcao)
             ' Values other than "0" or "1" leave the field defaults in place: Fechar True,
             ' PosCursor False, EntreLinha False.

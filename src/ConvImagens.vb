@@ -123,9 +123,9 @@ Public Class ConvImagens
             formato = SKEncodedImageFormat.Jpeg
         End If
 
-        Dim ArqConvertidos As New List(Of String) From {}
-        Dim TamOrig As New List(Of Long) From {}
-        Dim TamNovo As New List(Of Long) From {}
+        Dim ArqConvertidos As New List(Of String)
+        Dim TamOrig As New List(Of Long)
+        Dim TamNovo As New List(Of Long)
 
         Progresso.Value = 0
         ' One step per file, whether or not its conversion succeeds.
@@ -133,17 +133,17 @@ Public Class ConvImagens
         Progresso.Visible = True
 
 
-        For Each ArqVarrer As Object In ImagemCaminho.Items
+        For Each ArqVarrer As String In ImagemCaminho.Items
 
                 ' The output path is the input with its extension swapped, e.g. "C:\img\foto.png"
                 ' with WEBP becomes "C:\img\foto.webp"; an existing file there is overwritten.
-                If ConvertToFormat(CStr(ArqVarrer), IO.Path.ChangeExtension(CStr(ArqVarrer), extensao), formato, Qualidade.Value) = True Then
+                If ConvertToFormat(ArqVarrer, IO.Path.ChangeExtension(ArqVarrer, extensao), formato, Qualidade.Value) = True Then
                     ' Sizes are recorded only when the report is wanted; the three lists grow
                     ' together, so index n refers to the same file in each.
                     If ChkRelatorio.Checked = True Then
-                        ArqConvertidos.Add(CStr(ArqVarrer))
-                        Dim Info1 As New FileInfo(CStr(ArqVarrer))
-                        Dim Info2 As New FileInfo(IO.Path.ChangeExtension(CStr(ArqVarrer), extensao))
+                        ArqConvertidos.Add(ArqVarrer)
+                        Dim Info1 As New FileInfo(ArqVarrer)
+                        Dim Info2 As New FileInfo(IO.Path.ChangeExtension(ArqVarrer, extensao))
 
                         TamOrig.Add(Info1.Length)
                         TamNovo.Add(Info2.Length)
@@ -151,9 +151,9 @@ Public Class ConvImagens
 
                     ' When the output path equals the input ignoring case, the file just written
                     ' is the original, so deleting it would lose the only copy.
-                    If ChkExcluir.Checked = True AndAlso Not String.Equals(CStr(ArqVarrer), IO.Path.ChangeExtension(CStr(ArqVarrer), extensao), StringComparison.OrdinalIgnoreCase) Then
+                    If ChkExcluir.Checked = True AndAlso Not String.Equals(ArqVarrer, IO.Path.ChangeExtension(ArqVarrer, extensao), StringComparison.OrdinalIgnoreCase) Then
                         Try
-                            File.Delete(CStr(ArqVarrer))
+                            File.Delete(ArqVarrer)
                         Catch ex As Exception
 
                         End Try
@@ -168,9 +168,9 @@ Public Class ConvImagens
                 For NArqs As Integer = 0 To ArqConvertidos.Count - 1
                     ' New size as a percentage of the original, rounded to two places: 200,000 to
                     ' 50,000 bytes gives 25.
-                    Dim porc As Double = Math.Round(((CDbl(TamNovo(NArqs) * 100)) / CDbl(TamOrig(NArqs))), 2)
+                    Dim porc As Double = Math.Round(TamNovo(NArqs) * 100 / TamOrig(NArqs), 2)
                     TextRelatorio.AppendText(ArqConvertidos(NArqs) & " → " & extensao & vbCrLf)
-                    TextRelatorio.AppendText(CStr(TamOrig(NArqs).ToString("N0")) & " → " & CStr(TamNovo(NArqs).ToString("N0")) & " bytes" & " (" & CStr(porc) & "%)" & vbCrLf)
+                    TextRelatorio.AppendText(TamOrig(NArqs).ToString("N0") & " → " & TamNovo(NArqs).ToString("N0") & " bytes (" & porc & "%)" & vbCrLf)
                 Next
 
                 Progresso.Visible = False

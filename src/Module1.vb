@@ -466,10 +466,9 @@ Module Module1
         TimerLimpaStatus.Stop()
         Principal.Status.Text = Texto
         Principal.Status.Visible = True
-        Dim micro As Integer = IIf(MaisLongo, 5000, 0)
         ' The display time grows with the text: 20 characters give 20 * 90 + 2500 = 4300 ms, and
         ' 9300 ms when MaisLongo is set. The minimum of 2500 keeps the interval above zero.
-        TimerLimpaStatus.Interval = Texto.Length * 90 + 2500 + micro
+        TimerLimpaStatus.Interval = Texto.Length * 90 + 2500 + IIf(MaisLongo, 5000, 0)
         RemoveHandler TimerLimpaStatus.Tick, AddressOf SetStatusClean
         AddHandler TimerLimpaStatus.Tick, AddressOf SetStatusClean
         TimerLimpaStatus.Start()

@@ -80,8 +80,7 @@ Partial Public Class Principal
                         ' A preview built from the previous contents no longer matches the file.
                         ' Any failure here is ignored, so having no preview tab is not an error.
                         Try 'se já tem um result tab aberto pro doc, ele tá velho, remove key
-                            Dim webtemp As TabPage = Tabs.TabPages("TabWeb" & IDTabAtual())
-                            Tabs.TabPages.Remove(webtemp)
+                            Tabs.TabPages.Remove(Tabs.TabPages("TabWeb" & IDTabAtual()))
                         Catch ex As Exception
                         End Try
                         HistoricoAdd(Arquivo)
@@ -117,8 +116,7 @@ Partial Public Class Principal
                 DocGravadoEm.Remove(atual)
                 RemoveAba(Tabs.SelectedTab)
                 Try 'se tem um result tab aberto pro doc, fecha
-                    Dim webtemp As TabPage = Tabs.TabPages("TabWeb" & atual)
-                    RemoveAba(webtemp)
+                    RemoveAba(Tabs.TabPages("TabWeb" & atual))
                 Catch ex As Exception
                 End Try
                 ' With no tabs left, the status bar is reset to its idle state.

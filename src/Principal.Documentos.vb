@@ -148,8 +148,7 @@ Partial Public Class Principal
                 ' This removes the old preview tab of the reused id. Any error, such as there
                 ' being no such tab, is ignored.
                 Try
-                    Dim t As TabPage = Tabs.TabPages($"TabWeb{docID}")
-                    Tabs.TabPages.Remove(t)
+                    Tabs.TabPages.Remove(Tabs.TabPages($"TabWeb{docID}"))
                 Catch ex As Exception
                 End Try
                 HistoricoAdd(doc)
@@ -176,8 +175,7 @@ Partial Public Class Principal
                     End If
                 Next
                 Try
-                    Dim t As TabPage = Tabs.TabPages($"TabWeb{IDTabAtual()}")
-                    Tabs.TabPages.Remove(t)
+                    Tabs.TabPages.Remove(Tabs.TabPages($"TabWeb{IDTabAtual()}"))
                 Catch ex As Exception
                 End Try
                 HistoricoReload()
@@ -200,7 +198,7 @@ Partial Public Class Principal
         UsarFonteCoderToolStripMenuItem.Checked = True
         AjustaFonteLoad(sender.ToString)
         ' The background is black in dark mode and white otherwise.
-        AjustaFonte(myFontesAtual, myFontesAtualColor, CType(IIf(UsarDarkModeToolStripMenuItem.Checked, Drawing.Color.Black, Drawing.Color.White), Drawing.Color))
+        AjustaFonte(myFontesAtual, myFontesAtualColor, IIf(UsarDarkModeToolStripMenuItem.Checked, Drawing.Color.Black, Drawing.Color.White))
     End Sub
 
 #End Region
@@ -242,10 +240,10 @@ Partial Public Class Principal
             TextoCorrente = CType(Tabs.SelectedTab.Controls.Item(0), RichTextBox)
             TextoCorrente.Focus()
             ' When the editor's Tag is set, the isLatin1 label is shown.
-            isLatin1.Visible = IIf(TextoCorrente.Tag IsNot Nothing, True, False)
+            isLatin1.Visible = TextoCorrente.Tag IsNot Nothing
             UpPosicao()
             StatusNomeArquivo.Text = IIf(DocCaminho.Item(id) = "", "(ainda não gravado)", DocCaminho.Item(id))
-            StatusNomeArquivo.ForeColor = CType(IIf(TextoCorrente.Modified, Drawing.Color.DarkRed, SystemColors.GrayText), Drawing.Color)
+            StatusNomeArquivo.ForeColor = IIf(TextoCorrente.Modified, Drawing.Color.DarkRed, SystemColors.GrayText)
             Text = $"{Versao}{IIf(DocCaminho.Item(id) = "", "", $" - [{DocCaminho.Item(id)}]")}"
             ' The manual undo and redo buffers hold whole texts of the previous tab's document.
             ' Clearing them here keeps an undo from pasting one file's text into another tab.
@@ -264,7 +262,7 @@ Partial Public Class Principal
             Dim web As WebView2 = CType(Tabs.SelectedTab.Controls.Item(0), WebView2)
             If DocCaminho.ContainsKey(id) Then
                 StatusNomeArquivo.ForeColor = SystemColors.GrayText
-                StatusNomeArquivo.Text = $"Preview do documento {CType(IIf(DocCaminho.Item(id) = "", id, DocCaminho.Item(id)), String)}"
+                StatusNomeArquivo.Text = $"Preview do documento {IIf(DocCaminho.Item(id) = "", id, DocCaminho.Item(id))}"
                 ' Only a non-file source, such as a served project URL, is added to the status
                 ' text.
                 If web.Source IsNot Nothing AndAlso Not web.Source.IsFile Then

@@ -58,11 +58,10 @@ Partial Public Class Principal
     End Sub
 
     Private Sub ReplicarConfigWebTab(sender As Object, e As EventArgs)
-        Dim OrigTab As String = Tabs.SelectedTab.Name.Substring(6)
         Dim OrigWeb As WebView2 = Tabs.SelectedTab.Controls(0)
         For Each Page As TabPage In Tabs.TabPages
             If TypeOf Page.Controls(0) Is WebView2 AndAlso Page IsNot Tabs.SelectedTab Then
-                Dim DestWeb As Control = CType(Page.Controls(0), WebView2)
+                Dim DestWeb As Control = Page.Controls(0)
                 DestWeb.Dock = OrigWeb.Dock
                 DestWeb.Width = OrigWeb.Width
                 DestWeb.Height = OrigWeb.Height

@@ -13,7 +13,7 @@ Partial Public Class Principal
     ''' Toolbar buttons call the matching menu handler, so each tag is defined in one place.
     ''' </summary>
     Private Sub BotaoTR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoTR.Click
-        LinhaToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        LinhaToolStripMenuItem_Click(sender, e)
     End Sub
     ' COLUNA
     Private Sub ColunaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColunaToolStripMenuItem.Click
@@ -41,7 +41,7 @@ Partial Public Class Principal
         SetStatus("Script", False)
     End Sub
     Private Sub BotaoScript_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoScript.Click
-        ScriptToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        ScriptToolStripMenuItem_Click(sender, e)
     End Sub
     ' DIV
     Private Sub DivToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DivToolStripMenuItem.Click
@@ -49,7 +49,7 @@ Partial Public Class Principal
         SetStatus("Divisão", False)
     End Sub
     Private Sub BotaoDiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoDiv.Click
-        DivToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        DivToolStripMenuItem_Click(sender, e)
     End Sub
     ' SPAN
     Private Sub SpanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpanToolStripMenuItem.Click
@@ -57,7 +57,7 @@ Partial Public Class Principal
         SetStatus("Seção", False)
     End Sub
     Private Sub BotaSpan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaSpan.Click
-        SpanToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        SpanToolStripMenuItem_Click(sender, e)
     End Sub
 #End Region
 
@@ -160,11 +160,11 @@ Partial Public Class Principal
 #End Region
 
     Private Sub BotaoTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoTD.Click
-        ColunaToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        ColunaToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub BotaoCor_Click(sender As Object, e As EventArgs) Handles BotaoCor.Click
-        EscreverCorToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        EscreverCorToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub EscreverCorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EscreverCorToolStripMenuItem.Click
@@ -222,12 +222,12 @@ Partial Public Class Principal
         End If
     End Sub
     Private Sub LinhaColuna_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LinhaColuna.Click
-        IrParalinhaToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        IrParalinhaToolStripMenuItem_Click(sender, e)
     End Sub
 
 #Region "Principal"
     Private Sub BotaoLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoLink.Click
-        LinkToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        LinkToolStripMenuItem_Click(sender, e)
     End Sub
     ' LINK
     Private Sub LinkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkToolStripMenuItem.Click
@@ -240,7 +240,7 @@ Partial Public Class Principal
         SetStatus("Imagem", False)
     End Sub
     Private Sub BotaoImagem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoImagem.Click
-        ImagemToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        ImagemToolStripMenuItem_Click(sender, e)
     End Sub
     ' FAST PHP KEY
     Private Sub FastKeysPHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FastKeysPHP.Click
@@ -296,7 +296,7 @@ Partial Public Class Principal
         SetStatus("Hipertexto", False)
     End Sub
     Private Sub BotaoHTML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoHTML.Click
-        HipertextoToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        HipertextoToolStripMenuItem_Click(sender, e)
     End Sub
     ' cabeçalho
     Private Sub CabeçalhoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CabeçalhoToolStripMenuItem.Click
@@ -313,7 +313,7 @@ Partial Public Class Principal
         SetStatus("Cabeçalho", False)
     End Sub
     Private Sub BotaoHead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoHead.Click
-        CabeçalhoToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        CabeçalhoToolStripMenuItem_Click(sender, e)
     End Sub
     ' corpo
     Private Sub CorpoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CorpoToolStripMenuItem.Click
@@ -321,7 +321,7 @@ Partial Public Class Principal
         SetStatus("Corpo", False)
     End Sub
     Private Sub BotaoBody_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoBody.Click
-        CorpoToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        CorpoToolStripMenuItem_Click(sender, e)
     End Sub
     ' TÍTULO
     Private Sub TítuloToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TítuloToolStripMenuItem.Click
@@ -329,7 +329,7 @@ Partial Public Class Principal
         SetStatus("Título", False)
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        TítuloToolStripMenuItem_Click(CType(sender, Object), CType(e, EventArgs))
+        TítuloToolStripMenuItem_Click(sender, e)
     End Sub
     'META TAG
     Private Sub MetaTagToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetaTagToolStripMenuItem.Click
@@ -601,7 +601,7 @@ Partial Public Class Principal
 
 #Region "Comandos"
     Private Sub RemoverduplosEspaçosToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RemoverduplosEspaçosToolStripMenuItem.Click
-        Dim tx, th, ob As String
+        Dim tx, ob As String
         Dim bAction As Boolean = False
 
         If Tabs.SelectedTab Is Nothing OrElse TabWeb() Then Exit Sub

@@ -69,8 +69,7 @@ Public Class Templates
     Private Sub CmbTemplate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTemplate.SelectedIndexChanged
         If Not File.Exists(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm") Then Exit Sub
         Try
-            Dim TextoTemplate As String = File.ReadAllText(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm")
-            txtTexto.Text = TextoTemplate
+            txtTexto.Text = File.ReadAllText(CaminhoDados & "Templates\" & cmbTemplate.Text & ".ftm")
         Catch ex As Exception
             MsgBox("Erro ao ler o arquivo de template", MsgBoxStyle.Critical, "Erro")
         End Try
