@@ -157,7 +157,7 @@ Public Class Comandos
         End If
     End Sub
 
-    Private Sub Parametros_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Atributos.SelectedIndexChanged
+    Private Sub Atributos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Atributos.SelectedIndexChanged
         Dim vTxtEdit As TextBox, vCmbEdit As ComboBox, vEncontra() As Control, vSelecao() As String, vItem As String, vControl As Control
         ' Editors are created once per attribute, named "<attribute>-obj", and then only hidden.
         ' MontaComando reads values from every attribute, including the hidden ones.

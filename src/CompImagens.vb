@@ -88,9 +88,9 @@ Public Class CompImagens
                 Dim Nfile As Double = FileLen(tempFile & "." & vFormato)
                 ' A worked example: an original of 200,000 bytes and a result of 50,000 bytes
                 ' gives 25.
-                Dim porcentagemNaoLatex As Double = Math.Round((Nfile * 100) / Bfile, 2)
+                Dim porcentagem As Double = Math.Round((Nfile * 100) / Bfile, 2)
                 ' Quality is left out for PNG because the slider is disabled for that format.
-                DestSize.Text = FileLen(tempFile & "." & vFormato).ToString("N0") & " bytes (" & porcentagemNaoLatex & "%) @ " & vFormato.ToUpper & CStr(IIf(vFormato <> "png", " " & Qualidade.Value & "%", ""))
+                DestSize.Text = FileLen(tempFile & "." & vFormato).ToString("N0") & " bytes (" & porcentagem & "%) @ " & vFormato.ToUpper & CStr(IIf(vFormato <> "png", " " & Qualidade.Value & "%", ""))
 
                 If Bfile >= Nfile Then
                     DestSize.ForeColor = Color.Green

@@ -71,7 +71,7 @@ Partial Public Class Principal
                     ' The handler is attached after the first Source is set. The status for this
                     ' first load is written below, and the handler covers later navigations.
                     webBrowser.Source = New Uri(AnalisaURLPreview(meuDoc))
-                    AddHandler webBrowser.SourceChanged, AddressOf WebWinSourChanged
+                    AddHandler webBrowser.SourceChanged, AddressOf WebWinSourceChanged
                     'Muda o nome do arquivo na barra de status caso seja uma URL externa (fora do trecho do projeto)
                     If DocCaminho.ContainsKey(meuDoc) Then
                         StatusNomeArquivo.ForeColor = SystemColors.GrayText
@@ -90,7 +90,7 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Private Sub WebWinSourChanged(sender As Object, e As CoreWebView2SourceChangedEventArgs)
+    Private Sub WebWinSourceChanged(sender As Object, e As CoreWebView2SourceChangedEventArgs)
         Dim webBrowser As WebView2 = CType(sender, WebView2)
         ' The browser is named "Web" plus the document ID, so Substring(3) recovers the ID. This
         ' breaks if that naming changes.

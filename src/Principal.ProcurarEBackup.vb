@@ -334,7 +334,7 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles tmrBackup.Tick
+    Private Sub tmrBackup_Tick(sender As Object, e As EventArgs) Handles tmrBackup.Tick
         Dim BakFolder As String = "Backups\"
         ' Set path for zip file
         Dim zipPath As String = BakFolder & Now.ToString("yyyyMMdd-HHmmss") & ".zip"
@@ -385,7 +385,7 @@ Partial Public Class Principal
     End Sub
 
     Private Sub FazerBackupManualToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FazerBackupManualToolStripMenuItem.Click
-        Timer1_Tick(sender, e)
+        tmrBackup_Tick(sender, e)
         ' This message replaces the automatic-backup status set by the tick handler.
         SetStatus("Backup manual executado")
     End Sub

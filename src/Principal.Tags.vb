@@ -509,15 +509,15 @@ Partial Public Class Principal
         SetStatus("Blockquote", False)
     End Sub
     'SIMPLES
-    Dim g As String ' última tag digitada em TagSimplesToolStripMenuItem_Click
+    Dim UltimaTagSimples As String
     Private Sub TagSimplesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TagSimplesToolStripMenuItem.Click
         If Tabs.SelectedTab Is Nothing OrElse TabWeb() Then Exit Sub
-        Dim myG As String = InputBox("Qual tag você quer inserir rapidamente?", "Tag simples", g)
+        Dim NovaTag As String = InputBox("Qual tag você quer inserir rapidamente?", "Tag simples", UltimaTagSimples)
         ' A cancelled or empty InputBox returns "", and nothing is inserted.
-        If myG = "" Then Exit Sub
+        If NovaTag = "" Then Exit Sub
         ' The tag is trimmed only after the empty check.
-        g = Trim(myG)
-        InsereTagSimples(ComandoMaiusculo(g), True, False)
+        UltimaTagSimples = Trim(NovaTag)
+        InsereTagSimples(ComandoMaiusculo(UltimaTagSimples), True, False)
     End Sub
     'CANVAS
     Private Sub CanvasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CanvasToolStripMenuItem.Click

@@ -36,10 +36,6 @@ Partial Public Class Principal
     Friend WithEvents FastKeysCommentJS As ToolStripMenuItem
     Friend WithEvents CabeçalhoToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents TítuloToolStripMenuItem As ToolStripMenuItem
-    ''' <summary>
-    ''' The trailing 1 is part of the field name and must match exactly wherever the item is
-    ''' referenced.
-    ''' </summary>
     Friend WithEvents TableHeaderToolStripMenuItem1 As ToolStripMenuItem
     Friend WithEvents BotãoToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GrupoDeSeleçãoToolStripMenuItem As ToolStripMenuItem

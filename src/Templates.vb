@@ -5,7 +5,7 @@ Public Class Templates
         If (e.KeyChar = ChrW(27)) Then Me.DialogResult = DialogResult.Cancel : Me.Close()
     End Sub
 
-    Private Sub Projetos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Templates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With txtTexto
             .Font = myFontesAtual
             .ForeColor = myFontesAtualColor
