@@ -151,7 +151,7 @@ Public Class Comandos
     End Sub
 
     Private Sub Comandos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
-        If e.KeyChar = Chr(27) Then
+        If e.KeyChar = ChrW(Keys.Escape) Then
             Me.DialogResult = DialogResult.Cancel
             Close()
         End If
@@ -303,7 +303,7 @@ Public Class Comandos
                     Else
                         ' Double quotes in the value are replaced so they cannot end the quoted
                         ' attribute early.
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo(vAtr) & "=" & Chr(34) & vEncontra(0).Text.Replace(Chr(34), "&quot;") & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo(vAtr) & "=" & ControlChars.Quote & vEncontra(0).Text.Replace(ControlChars.Quote, "&quot;") & ControlChars.Quote
                     End If
                 End If
             End If
@@ -315,19 +315,19 @@ Public Class Comandos
                 Try
                     ReDim Preserve vAtributos(vAtributos.Length)
                     If vPendWidth > 0 Then
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("width") & "=" & Chr(34) & vPendWidth & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("width") & "=" & ControlChars.Quote & vPendWidth & ControlChars.Quote
                     Else
                         vEncontra2 = Controls.Find("width-obj", True)
                         vTxtEdit = vEncontra2(0)
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("width") & "=" & Chr(34) & vTxtEdit.Text & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("width") & "=" & ControlChars.Quote & vTxtEdit.Text & ControlChars.Quote
                     End If
                     ReDim Preserve vAtributos(vAtributos.Length)
                     If vPendHeight > 0 Then
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("height") & "=" & Chr(34) & vPendHeight & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("height") & "=" & ControlChars.Quote & vPendHeight & ControlChars.Quote
                     Else
                         vEncontra1 = Controls.Find("height-obj", True)
                         vTxtEdit = vEncontra1(0)
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("height") & "=" & Chr(34) & vTxtEdit.Text & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("height") & "=" & ControlChars.Quote & vTxtEdit.Text & ControlChars.Quote
                     End If
                     vTamanhoOK = True
                 Catch ex As Exception
@@ -343,11 +343,11 @@ Public Class Comandos
             If vObjSrc.Length > 0 Then
                 If vObjAlt.Length = 0 Then
                     ReDim Preserve vAtributos(vAtributos.Length)
-                    vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("alt") & "=" & Chr(34) & Path.GetFileNameWithoutExtension(vObjSrc(0).Text) & Chr(34)
+                    vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("alt") & "=" & ControlChars.Quote & Path.GetFileNameWithoutExtension(vObjSrc(0).Text) & ControlChars.Quote
                 Else
                     If vObjAlt(0).Text = "" Then
                         ReDim Preserve vAtributos(vAtributos.Length)
-                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("alt") & "=" & Chr(34) & Path.GetFileNameWithoutExtension(vObjSrc(0).Text) & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("alt") & "=" & ControlChars.Quote & Path.GetFileNameWithoutExtension(vObjSrc(0).Text) & ControlChars.Quote
                     End If
                 End If
             End If
@@ -358,11 +358,11 @@ Public Class Comandos
             Dim vObjLazy() As Control = Controls.Find("loading-obj", True)
             If vObjLazy.Length = 0 Then
                 ReDim Preserve vAtributos(vAtributos.Length)
-                vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("loading") & "=" & Chr(34) & "lazy" & Chr(34)
+                vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("loading") & "=" & ControlChars.Quote & "lazy" & ControlChars.Quote
             Else
                 If vObjLazy(0).Text = "" Then
                     ReDim Preserve vAtributos(vAtributos.Length)
-                    vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("loading") & "=" & Chr(34) & "lazy" & Chr(34)
+                    vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("loading") & "=" & ControlChars.Quote & "lazy" & ControlChars.Quote
                 End If
             End If
         End If
@@ -420,7 +420,7 @@ Public Class Comandos
         End If
         If vEstilo.Length > 0 Then
             ReDim Preserve vAtributos(vAtributos.Length)
-            vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("style") & "=" & Chr(34) & Join(vEstilo, ";") & Chr(34)
+            vAtributos(vAtributos.Length - 1) = ComandoMaiusculo("style") & "=" & ControlChars.Quote & Join(vEstilo, ";") & ControlChars.Quote
         End If
         Try
             For Each vLinha In gEventos.Rows
@@ -429,7 +429,7 @@ Public Class Comandos
                         ReDim Preserve vAtributos(vAtributos.Length)
                         ' Event names are written exactly as chosen. ComandoMaiusculo is not
                         ' applied to them.
-                        vAtributos(vAtributos.Length - 1) = vLinha.Cells(0).Value.ToString & "=" & Chr(34) & vLinha.Cells(1).Value.ToString & Chr(34)
+                        vAtributos(vAtributos.Length - 1) = vLinha.Cells(0).Value.ToString & "=" & ControlChars.Quote & vLinha.Cells(1).Value.ToString & ControlChars.Quote
                     End If
                 End If
             Next
@@ -451,7 +451,7 @@ Public Class Comandos
             ' vRetPos(0) is used as a 1-based line number. The current line is trimmed with tabs
             ' counted as spaces to find where its text begins.
             Try
-                vRetStr = TextoCorrente.Lines(vRetPos(0) - 1).Replace(Chr(9), " ").Trim
+                vRetStr = TextoCorrente.Lines(vRetPos(0) - 1).Replace(vbTab, " ").Trim
             Catch ex As Exception
             End Try
             Try
@@ -459,7 +459,7 @@ Public Class Comandos
                     ' InStr is 1-based, so vFIND - 1 is the indent width. For "    <div>", vFIND
                     ' is 5 and the indent is 4 spaces. On a blank line the caret column is used
                     ' instead.
-                    vFIND = InStr(TextoCorrente.Lines(vRetPos(0) - 1).Replace(Chr(9), " "), vRetStr)
+                    vFIND = InStr(TextoCorrente.Lines(vRetPos(0) - 1).Replace(vbTab, " "), vRetStr)
                 Else
                     vFIND = vRetPos(1)
                 End If

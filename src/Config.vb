@@ -80,8 +80,8 @@ Public Class Config
     End Sub
 
     Private Sub Config_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
-        ' Chr(27) is Esc. KeyPreview lets the form see it before the focused control does.
-        If e.KeyChar = Chr(27) Then
+        ' KeyPreview lets the form see Esc before the focused control does.
+        If e.KeyChar = ChrW(Keys.Escape) Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
             Me.Close()
         End If

@@ -229,7 +229,7 @@ Public Class ConvImagens
         ' Escape is ignored while the progress bar shows; with the report open it clears the batch
         ' instead of closing.
         If Progresso.Visible = False Then
-            If e.KeyChar = Chr(27) Then
+            If e.KeyChar = ChrW(Keys.Escape) Then
                 If TextRelatorio.Visible = True Then
                     Progresso.Visible = False
                     Conclui.Visible = True

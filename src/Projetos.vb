@@ -6,8 +6,8 @@ Public Class Projetos
 
     Private Sub Projetos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
 
-        ' Chr(27) is Esc. KeyPreview lets the form see it before the focused control does.
-        If e.KeyChar = Chr(27) Then
+        ' KeyPreview lets the form see Esc before the focused control does.
+        If e.KeyChar = ChrW(Keys.Escape) Then
             Me.DialogResult = DialogResult.Cancel
             Me.Close()
 

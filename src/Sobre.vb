@@ -95,7 +95,7 @@ Public Class Sobre
 
     Private Sub Sobre_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
 
-        If e.KeyChar = Chr(27) Then Me.Close()
+        If e.KeyChar = ChrW(Keys.Escape) Then Me.Close()
 
         ' Keys are ignored until a "p" starts the sequence.
         If Pressado = "" And e.KeyChar.ToString.Equals("p", StringComparison.CurrentCultureIgnoreCase) = False Then Exit Sub

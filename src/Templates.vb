@@ -1,8 +1,8 @@
 Imports System.IO
 Public Class Templates
 
-    Private Sub Projetos_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
-        If (e.KeyChar = ChrW(27)) Then Me.DialogResult = DialogResult.Cancel : Me.Close()
+    Private Sub Templates_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = ChrW(Keys.Escape) Then Me.DialogResult = DialogResult.Cancel : Me.Close()
     End Sub
 
     Private Sub Templates_Load(sender As Object, e As EventArgs) Handles MyBase.Load
