@@ -444,10 +444,6 @@ Public Class Comandos
             vRetPos = GetCaretInfo()
             'Vamos descobrir a coluna para alinhamento!
             vRetStr = ""
-            Try
-                TextoCorrente.Text.Substring(TextoCorrente.SelectionStart, 1)
-            Catch ex As Exception
-            End Try
             ' vRetPos(0) is used as a 1-based line number. The current line is trimmed with tabs
             ' counted as spaces to find where its text begins.
             Try

@@ -229,7 +229,7 @@ Partial Public Class Principal
         ' WebView2 reads this variable when a control creates its environment without a folder, so
         ' every preview shares the profile under CaminhoDados.
         Environment.SetEnvironmentVariable("WEBVIEW2_USER_DATA_FOLDER", CaminhoDados & "WebView\")
-        Dim EnvironmentTask = CoreWebView2Environment.CreateAsync(Nothing, CaminhoDados & "WebView\", Nothing)
+        CoreWebView2Environment.CreateAsync(Nothing, CaminhoDados & "WebView\", Nothing)
         Dim WebView2 As New Microsoft.Web.WebView2.WinForms.WebView2
         WebView2.EnsureCoreWebView2Async()
       Catch ex As Exception
